@@ -1,0 +1,7 @@
+Partial Public Class frmMain
+    Inherits System.Windows.Forms.Form
+
+#Region "Member Variables"
+
+#End Region
+End Class
