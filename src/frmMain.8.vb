@@ -234,6 +234,21 @@ Partial Public Class frmMain
         BrowserIETabPage.ImageIndex = 66
         BrowserIETabPage.Controls.Add(browserIE)
         browserIE.Dock = DockStyle.Fill
+        HandleBrowserIEEvents(browserIE)
+
+        tcMain.TabPages.Add(BrowserIETabPage)
+        ' The new tab is selected before navigating, so its first events count as coming from the
+        ' selected browser.
+        tcMain.SelectedTab = BrowserIETabPage
+
+        ' An empty Homepage uses the engine's own home page. Otherwise the form's GoHome helper is
+        ' used.
+        If tcMod.Homepage = "" Then browserIE.GoHome() Else GoHome(browserIE)
+    End Sub
+    ''' <summary>
+    ''' Gives an IE browser its BrowserTag and the handlers that every IE tab has.
+    ''' </summary>
+    Private Sub HandleBrowserIEEvents(ByVal browserIE As AxSHDocVw.AxWebBrowser)
         ' Each control gets its own BrowserTag, and the event handlers keep that tab's back,
         ' forward and progress state in it.
         browserIE.Tag = New tcMod.BrowserTag
@@ -246,15 +261,6 @@ Partial Public Class frmMain
         AddHandler browserIE.StatusTextChange, AddressOf WB_StatusTextChange
         AddHandler browserIE.TitleChange, AddressOf WB_TitleChange
         AddHandler browserIE.CommandStateChange, AddressOf WB_CommandStateChange
-
-        tcMain.TabPages.Add(BrowserIETabPage)
-        ' The new tab is selected before navigating, so its first events count as coming from the
-        ' selected browser.
-        tcMain.SelectedTab = BrowserIETabPage
-
-        ' An empty Homepage uses the engine's own home page. Otherwise the form's GoHome helper is
-        ' used.
-        If tcMod.Homepage = "" Then browserIE.GoHome() Else GoHome(browserIE)
     End Sub
     Private Sub AddBrowserMozTab()
         browserMoz = New AxMOZILLACONTROLLib.AxMozillaBrowser

@@ -363,26 +363,7 @@ Partial Public Class frmMain
                     Else
                         Link = .Item(2)
                     End If
-                    Select Case MsgBox("Are you sure you want to run " & Link & "?", MsgBoxStyle.YesNo, "Run " & Link & "?")
-                        Case MsgBoxResult.Yes
-                            ' These are the Win32 codes for file not found and access denied.
-                            ' Other codes show no message but are still logged.
-                            Const ErrorSystemCannotFindFile As Integer = 2
-                            Const ErrorAccessDenied As Integer = 5
-                            Try
-                                Process.Start(Link)
-                            Catch ex As System.ComponentModel.Win32Exception
-                                Select Case ex.NativeErrorCode
-                                    Case ErrorSystemCannotFindFile
-                                        MsgBox(ex.Message & ".  Check the path.")
-                                    Case ErrorAccessDenied
-                                        MsgBox(ex.Message & ".  You do not have permission to print this file.")
-                                    Case Else
-                                        'Do nothing
-                                End Select
-                                tcMod.ErrorLogAdd(ex.ToString())
-                            End Try
-                    End Select
+                    RunSystemLink(Link)
                 Case LinkType.browser
                     ' Browser aliases reuse the toolbar handler with a fake button whose Tag
                     ' carries the stored action name.
@@ -392,6 +373,32 @@ Partial Public Class frmMain
                     tbMain_ButtonClick(Me, TBC)
             End Select
         End With
+    End Sub
+
+    ''' <summary>
+    ''' Asks, then starts the program or file that a system link names.
+    ''' </summary>
+    Private Sub RunSystemLink(ByVal Link As String)
+        Select Case MsgBox("Are you sure you want to run " & Link & "?", MsgBoxStyle.YesNo, "Run " & Link & "?")
+            Case MsgBoxResult.Yes
+                ' These are the Win32 codes for file not found and access denied.
+                ' Other codes show no message but are still logged.
+                Const ErrorSystemCannotFindFile As Integer = 2
+                Const ErrorAccessDenied As Integer = 5
+                Try
+                    Process.Start(Link)
+                Catch ex As System.ComponentModel.Win32Exception
+                    Select Case ex.NativeErrorCode
+                        Case ErrorSystemCannotFindFile
+                            MsgBox(ex.Message & ".  Check the path.")
+                        Case ErrorAccessDenied
+                            MsgBox(ex.Message & ".  You do not have permission to print this file.")
+                        Case Else
+                            'Do nothing
+                    End Select
+                    tcMod.ErrorLogAdd(ex.ToString())
+                End Try
+        End Select
     End Sub
 #End Region
 

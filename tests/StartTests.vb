@@ -1,0 +1,16 @@
+Imports TorbeTor
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+Public Class StartTests
+    <Fact()>
+    Public Sub MainWindowOpensWithOneBrowserTab()
+        Dim main As New frmMain()
+        main.Show()
+        Application.DoEvents()
+        Assert.Equal(1, main.tcMain.TabCount)
+        Assert.True(main.BrowserTabSelected())
+        Assert.Equal("about:blank", main.SelectedBrowser().LocationURL)
+        main.Close()
+    End Sub
+End Class
