@@ -208,8 +208,8 @@ Partial Public Class frmMain
     End Sub
     Private Sub mnuPopupBlockedEditOptions_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPopupBlockedEditOptions.Click
         tcMod.frmOptions = New frmOptions(Me)
+        tcMod.frmOptions.tcOptions.SelectedTab = tcMod.frmOptions.tbpPopupBlocker
         tcMod.frmOptions.ShowDialog()
-        tcMod.frmOptions.tcOptions.SelectedIndex = 2
     End Sub
     Private Sub tmrPopupBlocked_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrPopupBlocked.Tick
         pbPopupBlocked.Enabled = False
@@ -353,10 +353,12 @@ Partial Public Class frmMain
         End If
     End Sub
     Private Sub SaveCurrentTab()
-
+        ExecSelectedBrowser(SHDocVw.OLECMDID.OLECMDID_SAVEAS)
     End Sub
     Private Sub SaveAllTabs()
-
+        For i As Integer = 0 To tcMain.TabCount - 1
+            If IsBrowserTab(i) Then OpenedBrowser(i).ExecWB(SHDocVw.OLECMDID.OLECMDID_SAVEAS, SHDocVw.OLECMDEXECOPT.OLECMDEXECOPT_DODEFAULT)
+        Next
     End Sub
     Private Sub SaveCurrentTabURL()
         Dim svfdDocumentURL As New SaveFileDialog

@@ -227,15 +227,19 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub mnuTCMainSaveCurrentTabURL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuTCMainSaveCurrentTabURL.Click
+        SaveCurrentTabURL()
     End Sub
 
     Private Sub mnuTCMainSaveCurrentTab_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuTCMainSaveCurrentTab.Click
+        SaveCurrentTab()
     End Sub
 
     Private Sub mnuTCMainSaveAllTabURLs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuTCMainSaveAllTabURLs.Click
+        SaveAllTabURLs()
     End Sub
 
     Private Sub mnuTCMainSaveAllTabs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuTCMainSaveAllTabs.Click
+        SaveAllTabs()
     End Sub
 
 #End Region
@@ -326,9 +330,8 @@ Partial Public Class frmMain
     Private Sub RunCommandAlias(ByVal Command As String)
         Dim Base As String = Command.Split(" ")(0)
         ' Options is the text after the first space, e.g. "wiki cats" gives Base "wiki" and
-        ' Options "cats". Input with no space leaves an empty string here, and Remove(0, 1) then
-        ' throws.
-        Dim Options As String = Command.Replace(Command.Split(" ")(0), "").Remove(0, 1)
+        ' Options "cats". Input with no space gives empty Options.
+        Dim Options As String = If(Command.Contains(" "), Command.Substring(Command.IndexOf(" ") + 1), "")
 
         Dim Link As String
 

@@ -678,13 +678,14 @@ Module tcMod
 
         Public Sub AddDownload(ByVal URL As String, ByVal DestFileName As String)
             Dim dl As New TCDownloader
-            dl.Download(URL, DestFileName, True)
             AddHandler dl.DownloadStatus, AddressOf Me.TCDownloader_DownloadStatus
             Downloads.Add(dl)
             Dim di As New DownloadInfo
             di.URL = URL
             di.DestFilename = DestFileName
             Info.Add(di)
+            ' Started once the download is listed, so its first status finds it.
+            dl.Download(URL, DestFileName, True)
             RaiseEvent DownloadsChanged()
         End Sub
         Public Sub PauseDownload(ByVal DownloadID As Integer)

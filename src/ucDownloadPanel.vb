@@ -13,7 +13,13 @@ Public Class ucDownloadPanel
     End Sub
 
     Private Sub btnHide_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHide.Click
+        ' The panel's parent is the pop-up panel that shows it.
+        Me.Parent.Hide()
+    End Sub
 
+    Private Sub pbDownload_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pbDownload.Click
+        Dim manager As New frmDownloadManager
+        manager.Show()
     End Sub
 
     Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
