@@ -10,6 +10,7 @@ Public Class Dialogs
     Private Shared WithEvents ticker As Timer
 
     Public Shared Sub Answer(ByVal ParamArray actions() As Action(Of Form))
+        answers.Clear()
         For Each action As Action(Of Form) In actions
             answers.Enqueue(action)
         Next
@@ -65,7 +66,7 @@ Public Class Dialogs
     End Function
 
     ''' <summary>Calls a handler that the form keeps private, as its event would.</summary>
-    Public Shared Sub Raise(ByVal target As Object, ByVal handler As String, ByVal ParamArray args() As Object)
-        target.GetType().GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(target, args)
-    End Sub
+    Public Shared Function Raise(ByVal target As Object, ByVal handler As String, ByVal ParamArray args() As Object) As Object
+        Return target.GetType().GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(target, args)
+    End Function
 End Class
