@@ -1,0 +1,163 @@
+Imports System.IO
+Imports TorbeTor
+
+Public Class OptionsTests
+    Private Shared ReadOnly Settings As String = Path.Combine(Application.StartupPath, "settings.tco")
+
+    Private Shared Sub Reset()
+        File.Delete(Settings)
+        tcMod.SetDefaults()
+        tcMod.PopupAllowedSites.Clear()
+    End Sub
+
+    <Fact()>
+    Public Sub OkStoresTheSettingsAndTheNextStartReadsThem()
+        Dim page As String = PageFile("<title>Home page</title>")
+        Dim main As frmMain = OpenMain()
+        Try
+            Dialogs.Answer(Sub(f)
+                               Dim options As frmOptions = CType(f, frmOptions)
+                               options.chkHomepageDefault.Checked = False
+                               options.txtHomepage.Text = page
+                               options.btnOK.PerformClick()
+                           End Sub)
+            main.mnuToolsOptions.PerformClick()
+            tcMod.Homepage = ""
+            tcMod.LoadOptions()
+            Assert.Equal(page, tcMod.Homepage)
+            ClickButton(main.tbMain, "Home")
+            Assert.Equal(page, main.SelectedBrowser().LocationURL)
+            Dialogs.Answer(Sub(f)
+                               CType(f, frmOptions).txtHomepage.Text = "about:blank"
+                               CType(f, frmOptions).btnCancel.PerformClick()
+                           End Sub)
+            main.mnuToolsOptions.PerformClick()
+            Assert.Equal(page, tcMod.Homepage)
+        Finally
+            main.Close()
+            Reset()
+        End Try
+    End Sub
+
+    <Fact()>
+    Public Sub ApplyRebuildsTheToolbarButtons()
+        Dim main As frmMain = OpenMain()
+        Try
+            Assert.Contains("Search", main.tbMain.Buttons.Cast(Of ToolBarButton).Select(Function(b) b.Tag.ToString()))
+            Dialogs.Answer(Sub(f)
+                               Dim options As frmOptions = CType(f, frmOptions)
+                               options.clbToolbarButtons.SetItemChecked(0, False)
+                               options.clbToolbarButtons.SetItemChecked(7, True)
+                               options.btnApply.PerformClick()
+                               options.btnCancel.PerformClick()
+                           End Sub)
+            main.mnuToolsOptions.PerformClick()
+            Dim tags = main.tbMain.Buttons.Cast(Of ToolBarButton).Select(Function(b) b.Tag.ToString()).ToList()
+            Assert.DoesNotContain("Search", tags)
+            Assert.Contains("Settings", tags)
+        Finally
+            main.Close()
+            Reset()
+        End Try
+    End Sub
+
+    <Fact()>
+    Public Sub ToolbarMenuAddsAWebLinkButton()
+        Dim page As String = PageFile("<title>Linked</title>")
+        Dim main As frmMain = OpenMain()
+        Try
+            Dialogs.Answer(Sub(f)
+                               Dim add As frmToolbarBtnAdd = CType(f, frmToolbarBtnAdd)
+                               add.txtBtnText.Text = "Local"
+                               add.txtDescription.Text = "Local page"
+                               add.lvIcons.Items(3).Selected = True
+                               add.rbtnWebLink.Checked = True
+                               add.chkWebLinkOpenInNewTab.Checked = True
+                               add.txtWebLink.Text = page
+                               add.btnAddButton.PerformClick()
+                           End Sub)
+            main.mnuTBMainAddButton.PerformClick()
+            Dim button As ToolBarButton = main.tbMain.Buttons(main.tbMain.Buttons.Count - 1)
+            Assert.Equal("Local", button.Text)
+            Assert.Equal(3, button.ImageIndex)
+            Dialogs.Raise(main.tbMain, "OnButtonClick", New ToolBarButtonClickEventArgs(button))
+            Assert.Equal(2, main.tcMain.TabCount)
+            Assert.Equal("Linked", main.tcMain.SelectedTab.Text)
+        Finally
+            main.Close()
+            Reset()
+        End Try
+    End Sub
+
+    <Fact()>
+    Public Sub CommandAliasesRunFromTheAddressBar()
+        Dim page As String = PageFile("<title>Aliased</title>")
+        Dim main As frmMain = OpenMain()
+        Try
+            Dialogs.Answer(Sub(f)
+                               Dim add As frmCommandAliasAdd = CType(f, frmCommandAliasAdd)
+                               add.txtCmdBase.Text = "t"
+                               add.rbtnWebLink.Checked = True
+                               add.chkWebLinkFromCmdArg.Checked = True
+                               add.btnAddAlias.PerformClick()
+                           End Sub)
+            Dim dialog As New frmCommandAliasAdd(New frmOptions(main), frmCommandAliasAdd.actionType.Add)
+            dialog.ShowDialog()
+            tcMod.CommandAliasTbl.Rows.Add(tcMod.CommandAlias("fav", LinkType.browser, False, "Favs"))
+            main.cmbURL.Text = "t " & page
+            ClickButton(main.tbAddressBar, "Go")
+            Assert.Equal("Aliased", main.tcMain.SelectedTab.Text)
+            main.cmbURL.Text = "t"
+            ClickButton(main.tbAddressBar, "Go")
+            main.cmbURL.Text = "fav"
+            ClickButton(main.tbAddressBar, "Go")
+            Assert.True(main.pnlLeft.Visible)
+            Assert.Same(main.tbpFavorites, main.tcSidebar.SelectedTab)
+        Finally
+            main.Close()
+            Reset()
+        End Try
+    End Sub
+
+    <Fact()>
+    Public Sub AllowedSitesLetTheirPopupsOpen()
+        Dim popup As String = PageFile("<title>Allowed popup</title>")
+        Dim opener As String = PageFile("<script>window.open('" & popup & "')</script>")
+        Dim main As frmMain = OpenMain()
+        Try
+            Dialogs.Answer(Sub(f)
+                               Dim options As frmOptions = CType(f, frmOptions)
+                               options.tcOptions.SelectedTab = options.tbpPopupBlocker
+                               options.txtPBAddAllowedSite.Text = Path.GetTempPath()
+                               options.btnPBAddAllowedSite.PerformClick()
+                               options.btnOK.PerformClick()
+                           End Sub)
+            main.mnuPopupBlockedEditOptions.PerformClick()
+            main.SelectedBrowser().Navigate(opener)
+            Assert.Equal(2, main.tcMain.TabCount)
+            Assert.Equal("Allowed popup", main.tcMain.SelectedTab.Text)
+        Finally
+            main.Close()
+            Reset()
+        End Try
+    End Sub
+
+    <Fact()>
+    Public Sub GeckoEngineOpensMozillaTabs()
+        tcMod.DefaultEngine = "Gecko"
+        Dim main As New frmMain()
+        Try
+            File.Delete(Settings)
+            tcMod.SaveOptions()
+            main.Show()
+            Assert.True(main.IsBrowserMoz(main.SelectedBrowser()))
+            main.btnAddTab.PerformClick()
+            Assert.True(main.IsBrowserMoz(main.SelectedBrowser()))
+            main.SelectedBrowser().Navigate(PageFile("<title>Gecko page</title>"))
+            Assert.Equal("Gecko page", main.tcMain.SelectedTab.Text)
+        Finally
+            main.Close()
+            Reset()
+        End Try
+    End Sub
+End Class
