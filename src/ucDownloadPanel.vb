@@ -141,7 +141,8 @@ Public Class ucDownloadPanel
     End Sub
 
     Private Sub DownloaderStatusChanged(ByVal DownloadID As Integer, ByVal PercentComplete As Integer, ByVal BytesTransferred As Integer, ByVal TotalBytes As Integer)
-        UpdateUI()
+        ' Status comes from the download's thread; the list is rebuilt on the panel's own thread.
+        If IsHandleCreated Then BeginInvoke(New MethodInvoker(AddressOf UpdateUI))
     End Sub
 
 End Class

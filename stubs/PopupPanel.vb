@@ -23,6 +23,7 @@ Namespace Global.Dualass.DownloadManager
         End Sub
 
         Public Shadows Sub Show()
+            If anchorControl.IsDisposed Then Exit Sub
             If anchorControl.InvokeRequired Then
                 anchorControl.Invoke(New MethodInvoker(AddressOf Show))
                 Exit Sub

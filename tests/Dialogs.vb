@@ -35,7 +35,8 @@ Public Class Dialogs
         For Each f As Form In Application.OpenForms
             If f.Modal AndAlso f.Visible AndAlso Not seen.Contains(f) Then
                 seen.Add(f)
-                answers.Dequeue()(f)
+                ' Run after this tick returns, so a window that the answer opens is answered too.
+                f.BeginInvoke(answers.Dequeue(), f)
                 Exit Sub
             End If
         Next
@@ -53,6 +54,15 @@ Public Class Dialogs
             If inner IsNot Nothing Then Return inner
         Next
         Return Nothing
+    End Function
+
+    ''' <summary>Types the text into the window's first text box and presses OK.</summary>
+    Public Shared Function Type(ByVal text As String) As Action(Of Form)
+        Return Sub(f)
+                   Dim box As Control = f.Controls.Cast(Of Control).First(Function(c) TypeOf c Is TextBox)
+                   box.Text = text
+                   FindButton(f, "OK").PerformClick()
+               End Sub
     End Function
 
     ''' <summary>Types a path into a file dialog and accepts it.</summary>

@@ -1,0 +1,90 @@
+Imports System.IO
+Imports System.Threading
+Imports TorbeTor
+
+Public Class DownloadTests
+    Private Shared Function Payload(ByVal size As Integer) As Byte()
+        Dim data(size - 1) As Byte
+        Call New Random(size).NextBytes(data)
+        Return data
+    End Function
+
+    <Fact()>
+    Public Sub ZipLinkIsDownloadedByTheManagerAndThePanelShows()
+        Using server As New PageServer()
+            server.Pages("/files/archive.zip") = Payload(200000)
+            Dim main As frmMain = OpenMain()
+            Dim dest As String = TempPath(".zip")
+            Dialogs.Answer(Dialogs.Click("Yes"), Dialogs.FileName(dest))
+            main.SelectedBrowser().Navigate(server.Url("/files/archive.zip"))
+            Assert.Equal("about:blank", main.SelectedBrowser().LocationURL)
+            WaitFor(Function() File.Exists(dest) AndAlso New FileInfo(dest).Length = 200000 AndAlso main.downloadPanel.Parent.Visible)
+            Assert.Equal(server.Pages("/files/archive.zip"), File.ReadAllBytes(dest))
+            Dialogs.Raise(main.downloadPanel, "btnHide_Click", main.downloadPanel.btnHide, EventArgs.Empty)
+            Assert.False(main.downloadPanel.Parent.Visible)
+            main.Close()
+        End Using
+    End Sub
+
+    <Fact()>
+    Public Sub PanelAddResumesAPartialFileByRange()
+        Using server As New PageServer()
+            server.Pages("/big.bin") = Payload(100000)
+            Dim dest As String = TempPath(".bin")
+            File.WriteAllBytes(dest, server.Pages("/big.bin").Take(30000).ToArray())
+            Dim main As frmMain = OpenMain()
+            Dialogs.Raise(main, "pbDownloads_Click", main.pbDownloads, EventArgs.Empty)
+            Dialogs.Answer(Dialogs.Type(server.Url("/big.bin")), Dialogs.FileName(dest), Dialogs.Click("OK"))
+            main.downloadPanel.btnAdd.PerformClick()
+            WaitFor(Function() New FileInfo(dest).Length = 100000)
+            Assert.Equal(server.Pages("/big.bin"), File.ReadAllBytes(dest))
+            Assert.Contains("/big.bin bytes=30000-99999", server.Requests)
+            Assert.Contains(server.Url("/big.bin"), main.downloadPanel.lbDownloads.Items.Cast(Of String))
+            main.Close()
+        End Using
+    End Sub
+
+    <Fact()>
+    Public Sub BatchManagerDownloadsEachAddressIntoTheFolder()
+        Using server As New PageServer()
+            server.Pages("/a.txt") = Payload(5000)
+            server.Pages("/b.txt") = Payload(7000)
+            Dim main As frmMain = OpenMain()
+            Dialogs.Raise(main.downloadPanel, "pbDownload_Click", main.downloadPanel.pbDownload, EventArgs.Empty)
+            Dim manager As frmDownloadManager = Application.OpenForms.OfType(Of frmDownloadManager)().Last()
+            Dialogs.Answer(Dialogs.Type(server.Url("/a.txt")))
+            manager.btnAddURL.PerformClick()
+            manager.lbDownloads.Items.Add(server.Url("/b.txt"))
+            Dim list As String = TempPath(".txt")
+            Dialogs.Answer(Dialogs.FileName(list))
+            manager.btnSaveURLs.PerformClick()
+            manager.lbDownloads.Items.Clear()
+            Dialogs.Answer(Dialogs.FileName(list))
+            manager.btnImportURLs.PerformClick()
+            Assert.Equal(2, manager.lbDownloads.Items.Count)
+            Dim folder As String = Directory.CreateDirectory(TempPath("")).FullName
+            manager.txtDestDir.Text = folder
+            manager.btnDownload.PerformClick()
+            WaitFor(Function() manager.btnDownload.Enabled AndAlso manager.pbTotal.Value = 100)
+            Assert.Equal(server.Pages("/b.txt"), File.ReadAllBytes(Path.Combine(folder, "b.txt")))
+            Assert.Equal("Status: Completed", manager.lblStatus.Text)
+            manager.Close()
+            main.Close()
+        End Using
+    End Sub
+
+    <Fact()>
+    Public Sub CancelledBatchStopsBeforeTheNextFile()
+        Using server As New PageServer()
+            server.Pages("/a.txt") = Payload(5000)
+            Dim folder As String = Directory.CreateDirectory(TempPath("")).FullName
+            Dim states As New List(Of String)
+            Using batch As New Download.BatchDownloader()
+                AddHandler batch.StateChanged, Sub(sender, e) states.Add(e.DownloadState)
+                batch.Download(New String() {server.Url("/a.txt"), server.Url("/a.txt")}, folder, New ManualResetEvent(True))
+            End Using
+            Assert.Equal("Cancelled", states.Last())
+            Assert.Empty(Directory.GetFiles(folder))
+        End Using
+    End Sub
+End Class
