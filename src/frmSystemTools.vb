@@ -174,9 +174,9 @@ Partial Public Class frmSystemTools
         ' The hive name sits after the "HKEY_" prefix, at index 5, so a match is always greater
         ' than 0. If the label matches neither hive, regkey stays Nothing and the exception from
         ' DeleteValue lands in the Catch below.
-        If lblSPKey.Text.IndexOf("LOCAL_MACHINE") > 0 Then
+        If lblSPKey.Text.IndexOf("LOCAL_MACHINE", StringComparison.OrdinalIgnoreCase) > 0 Then
             regkey = registry.LocalMachine.OpenSubKey(remvalue, True)
-        ElseIf lblSPKey.Text.IndexOf("CURRENT_USER") > 0 Then
+        ElseIf lblSPKey.Text.IndexOf("CURRENT_USER", StringComparison.OrdinalIgnoreCase) > 0 Then
             regkey = registry.CurrentUser.OpenSubKey(remvalue, True)
         End If
 
