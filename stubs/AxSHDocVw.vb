@@ -158,6 +158,7 @@ Namespace Global.AxSHDocVw
                 Html = "<html><head><title>Cannot display the page</title></head><body>" & Net.WebUtility.HtmlEncode(ex.Message) & "</body></html>"
             End Try
             Dim text As String = Regex.Replace(Html, "<(script|style|title)[^>]*>.*?</\1>", "", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
+            text = Regex.Replace(text, "<(br|/p|/h\d|/div|/li|/tr)\b[^>]*>", vbCrLf, RegexOptions.IgnoreCase)
             view.Text = Net.WebUtility.HtmlDecode(Regex.Replace(text, "<[^>]*>", "")).Trim()
             progress = New TProgress
             progress.progress = 100
