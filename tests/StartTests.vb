@@ -5,9 +5,7 @@ Imports TorbeTor
 Public Class StartTests
     <Fact()>
     Public Sub MainWindowOpensWithOneBrowserTab()
-        Dim main As New frmMain()
-        main.Show()
-        Application.DoEvents()
+        Dim main As frmMain = OpenMain()
         Assert.Equal(1, main.tcMain.TabCount)
         Assert.True(main.BrowserTabSelected())
         Assert.Equal("about:blank", main.SelectedBrowser().LocationURL)
