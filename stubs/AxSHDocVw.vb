@@ -42,6 +42,13 @@ Namespace Global.AxSHDocVw
     Public Class AxWebBrowser
         Inherits BrowserStandIn(Of DWebBrowserEvents2_BeforeNavigate2Event, DWebBrowserEvents2_DocumentCompleteEvent, DWebBrowserEvents2_NewWindow2Event, DWebBrowserEvents2_ProgressChangeEvent, DWebBrowserEvents2_StatusTextChangeEvent, DWebBrowserEvents2_TitleChangeEvent, DWebBrowserEvents2_CommandStateChangeEvent)
         Public Event SetSecureLockIcon(ByVal sender As Object, ByVal e As DWebBrowserEvents2_SetSecureLockIconEvent)
+
+        ' Each page's security: none (0) for http:// and file://, 128-bit (6) for https://.
+        Private Sub RaiseSecureLockIcon(ByVal sender As Object, ByVal e As DWebBrowserEvents2_DocumentCompleteEvent) Handles MyBase.DocumentComplete
+            Dim lock As New DWebBrowserEvents2_SetSecureLockIconEvent
+            If LocationURL.StartsWith("https:", StringComparison.OrdinalIgnoreCase) Then lock.secureLockIcon = 6
+            RaiseEvent SetSecureLockIcon(Me, lock)
+        End Sub
     End Class
 
     Public Class BrowserStandIn(Of TBefore As {DWebBrowserEvents2_BeforeNavigate2Event, New}, TComplete As {DWebBrowserEvents2_DocumentCompleteEvent, New}, TNewWindow As {DWebBrowserEvents2_NewWindow2Event, New}, TProgress As {DWebBrowserEvents2_ProgressChangeEvent, New}, TStatus As {DWebBrowserEvents2_StatusTextChangeEvent, New}, TTitle As {DWebBrowserEvents2_TitleChangeEvent, New}, TCommand As {DWebBrowserEvents2_CommandStateChangeEvent, New})
@@ -70,6 +77,12 @@ Namespace Global.AxSHDocVw
             view.ScrollBars = ScrollBars.Both
             view.Dock = DockStyle.Fill
             Controls.Add(view)
+        End Sub
+
+        ' Mono's text box shrinks to one line when its handle is made: lay it out again to fill.
+        Protected Overrides Sub OnCreateControl()
+            MyBase.OnCreateControl()
+            PerformLayout()
         End Sub
 
         Public ReadOnly Property LocationURL() As String
@@ -107,6 +120,8 @@ Namespace Global.AxSHDocVw
         End Property
 
         Public Sub Navigate(ByVal URL As String)
+            ' An address without a scheme, such as example.org, is an http:// one.
+            If Not Uri.TryCreate(URL, UriKind.Absolute, Nothing) Then URL = "http://" & URL
             Dim before As New TBefore
             before.uRL = URL
             RaiseEvent BeforeNavigate2(Me, before)

@@ -94,7 +94,10 @@ Public Class BrowseTests
             End Using
             server.Add("/index.html", "<title>Served</title>")
             Dim main As frmMain = OpenMain()
-            main.SelectedBrowser().Navigate(server.Url("/index.html"))
+            main.cmbURL.Text = "127.0.0.1:" & server.Port & "/index.html"
+            ClickButton(main.tbAddressBar, "Go")
+            Assert.Equal(server.Url("/index.html"), main.SelectedBrowser().LocationURL)
+            Assert.Equal("No Security", main.sbSecure.ToolTipText)
             Assert.Equal(72, main.tcMain.SelectedTab.ImageIndex)
             Assert.Equal("Done", main.sbStatus.Text)
             main.SetPBar()

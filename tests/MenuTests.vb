@@ -18,13 +18,17 @@ Public Class MenuTests
         Dim main As frmMain = OpenMain()
         Dim page As String = PageFile("<title>Exported</title>")
         main.SelectedBrowser().Navigate(page)
+        main.btnAddTab.PerformClick()
         Dim links As String = TempPath(".tln")
         Dialogs.Answer(Dialogs.FileName(links))
         main.mnuFileExport.PerformClick()
         Dialogs.Answer(Dialogs.FileName(links))
         main.mnuFileImport.PerformClick()
-        Assert.Equal(2, main.tcMain.TabCount)
-        Assert.Equal(page, main.SelectedBrowser().LocationURL)
+        Assert.Equal(4, main.tcMain.TabCount)
+        Assert.Equal("about:blank", main.SelectedBrowser().LocationURL)
+        Assert.Equal(page, main.OpenedBrowser(2).LocationURL)
+        ' The page's text fills each new tab's browser.
+        Assert.Equal(main.SelectedBrowser().ClientSize, main.SelectedBrowser().Controls(0).Size)
         main.Close()
     End Sub
 

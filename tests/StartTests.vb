@@ -9,6 +9,7 @@ Public Class StartTests
         Assert.Equal(1, main.tcMain.TabCount)
         Assert.True(main.BrowserTabSelected())
         Assert.Equal("about:blank", main.SelectedBrowser().LocationURL)
+        Assert.True(main.cmbSearch.Width >= 100)
         main.Close()
     End Sub
 End Class
