@@ -546,7 +546,7 @@ Partial Public Class frmMain
 
 #Region " Misc UI Items "
     Private Sub tcSidebar_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tcSidebar.SelectedIndexChanged
-
+        lblSidebar.Text = tcSidebar.SelectedTab.Text
     End Sub
 
     Private Sub tmrUpdate_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrUpdate.Tick

@@ -991,6 +991,7 @@ Partial Class frmMain
         'lblSidebar
         '
         Me.lblSidebar.Font = New System.Drawing.Font("Bradley Hand ITC", 14.25!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblSidebar.AutoSize = True
         Me.lblSidebar.Location = New System.Drawing.Point(4, 4)
         Me.lblSidebar.Name = "lblSidebar"
         Me.lblSidebar.Size = New System.Drawing.Size(74, 18)

@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Edits the RSS feed list of the main window: a feed's name and address, add and remove. OK saves
-''' XmlRss.xml beside the program and refreshes the sidebar's news.
+''' XmlRss.xml beside the program and shows the chosen feed's news in the sidebar.
 ''' </summary>
 Public Class frmRSSDialog
     Inherits System.Windows.Forms.Form
@@ -78,7 +78,10 @@ Public Class frmRSSDialog
         If txtURL.Text <> "" Then btnAdd.PerformClick()
         sendingForm.XmlRssDS.AcceptChanges()
         sendingForm.XmlRssDS.WriteXml(Application.StartupPath & "\XmlRss.xml", XmlWriteMode.WriteSchema)
-        sendingForm.btnRSSRefresh.PerformClick()
+        ' The main window is disabled while this dialog is open, so a click on its Refresh button
+        ' would do nothing. Mono's feed list loses its choice when a feed is added: choosing the
+        ' first feed again reads its news.
+        If sendingForm.cmbRss.SelectedIndex = -1 AndAlso sendingForm.cmbRss.Items.Count > 0 Then sendingForm.cmbRss.SelectedIndex = 0
         Me.Close()
     End Sub
 End Class

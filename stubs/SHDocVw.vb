@@ -31,7 +31,10 @@ Namespace Global.SHDocVw
         End Sub
 
         Public Sub AddDesktopComponent(ByVal URL As String, ByVal Type As String)
-            WriteShortcut(Folder(Environment.SpecialFolder.Desktop), New Uri(URL).Host, URL)
+            ' The shortcut is named after the address's last part, or its host where the path has none.
+            Dim page As New Uri(URL)
+            Dim name As String = Path.GetFileName(page.LocalPath)
+            WriteShortcut(Folder(Environment.SpecialFolder.Desktop), If(name = "", page.Host, name), URL)
         End Sub
 
         Public Sub ShowBrowserUI(ByVal bstrName As String, ByRef pvarIn As Object)

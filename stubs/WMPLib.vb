@@ -1,6 +1,6 @@
 ' Stand-in for the Windows Media Player control (AxWMPLib, WMPLib). A device is not rebuilt: this
 ' plain control keeps the player's state (the file or address, play, pause, stop, position, volume
-' and mute) without sound; its clock runs while it plays.
+' and mute) without sound; its clock runs while it plays, and it stops at the end of a .wav file.
 Namespace Global.WMPLib
 
     Public Enum WMPPlayState
@@ -34,22 +34,30 @@ Namespace Global.WMPLib
 
     Public Class Controls
         Public currentItem As New Media
-        Public state As WMPPlayState = WMPPlayState.wmppsUndefined
+        Private _state As WMPPlayState = WMPPlayState.wmppsUndefined
         Private ReadOnly clock As New Stopwatch
         Private offset As Double
 
+        ' The player stops at the end of media whose length it knows.
+        Public ReadOnly Property state() As WMPPlayState
+            Get
+                If _state = WMPPlayState.wmppsPlaying AndAlso currentItem.duration > 0 AndAlso currentPosition >= currentItem.duration Then [stop]()
+                Return _state
+            End Get
+        End Property
+
         Public Sub play()
-            state = WMPPlayState.wmppsPlaying
+            _state = WMPPlayState.wmppsPlaying
             clock.Start()
         End Sub
 
         Public Sub pause()
-            state = WMPPlayState.wmppsPaused
+            _state = WMPPlayState.wmppsPaused
             clock.Stop()
         End Sub
 
         Public Sub [stop]()
-            state = WMPPlayState.wmppsStopped
+            _state = WMPPlayState.wmppsStopped
             clock.Reset()
             offset = 0
         End Sub

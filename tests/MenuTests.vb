@@ -33,6 +33,21 @@ Public Class MenuTests
     End Sub
 
     <Fact()>
+    Public Sub EachPageSentToTheDesktopGetsItsOwnShortcut()
+        Dim desktop As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(desktop)
+        Environment.SetEnvironmentVariable("XDG_DESKTOP_DIR", desktop)
+        Dim main As frmMain = OpenMain()
+        For Each page As String In {PageFile("<title>One</title>"), PageFile("<title>Two</title>")}
+            main.SelectedBrowser().Navigate(page)
+            main.mnuFileSendShortcutToDesktop.PerformClick()
+            Assert.Contains("URL=" & page, File.ReadAllText(Path.Combine(desktop, Path.GetFileName(New Uri(page).LocalPath) & ".url")))
+        Next
+        Assert.Equal(2, Directory.GetFiles(desktop).Length)
+        main.Close()
+    End Sub
+
+    <Fact()>
     Public Sub ImportRefusesAFileWithoutTheHeader()
         Dim main As frmMain = OpenMain()
         Dim links As String = TempPath(".tln")

@@ -9,6 +9,8 @@ Public Class SidebarTests
         Assert.True(main.pnlLeft.Visible)
         Assert.Same(main.tbpFavorites, main.tcSidebar.SelectedTab)
         Assert.Equal(tcMod.SidebarWidth, tcMod.SidebarCurrentWidth)
+        main.tcSidebar.SelectedTab = main.tbpMedia
+        Assert.Equal(main.tbpMedia.Text, main.lblSidebar.Text)
         ClickButton(main.tbMain, "News")
         Assert.True(main.pnlLeft.Visible)
         Assert.Same(main.tbpRSS, main.tcSidebar.SelectedTab)
@@ -49,12 +51,17 @@ Public Class SidebarTests
                            Dim dialog As frmRSSDialog = CType(f, frmRSSDialog)
                            dialog.txtName.Text = "Local news"
                            dialog.txtURL.Text = feed
+                           dialog.btnAdd.PerformClick()
+                           dialog.txtName.Text = "More news"
+                           dialog.txtURL.Text = feed
                            dialog.btnOK.PerformClick()
                        End Sub)
         main.btnRSSEdit.PerformClick()
         Dim saved As String = Path.Combine(Application.StartupPath, "XmlRss.xml")
         Try
-            Assert.Contains("Local news", File.ReadAllText(saved))
+            Assert.Contains("More news", File.ReadAllText(saved))
+            Assert.Equal(0, main.cmbRss.SelectedIndex)
+            main.btnRSSRefresh.PerformClick()
             Assert.Equal("First story", main.lnkRSSTitle.Text)
             Dialogs.Raise(main, "lblRSSNext_Click", main.lblRSSNext, EventArgs.Empty)
             Assert.Equal("Second story", main.lnkRSSTitle.Text)
@@ -91,6 +98,11 @@ Public Class SidebarTests
         main.btnMediaMute.PerformClick()
         Assert.True(main.wmpPlayer.settings.mute)
         Assert.Equal("Unmute", main.btnMediaMute.Text)
+        main.tbMediaPosition.Value = 2
+        Dialogs.Raise(main, "tbMediaPosition_Scroll", main.tbMediaPosition, EventArgs.Empty)
+        main.btnMediaPlayPause.PerformClick()
+        Dialogs.Raise(main, "tmrUpdate_Tick", main.tmrUpdate, EventArgs.Empty)
+        Assert.False(main.mediaPlaying)
         main.Close()
     End Sub
 
