@@ -97,6 +97,8 @@ Public Class frmToolbarBtnAdd
                         ' the mapping in btnAddButton_Click. Keys with no case are the list text
                         ' itself, e.g. "Search" or "Settings".
                         Select Case btnLine.Item(5)
+                            Case "Favs"
+                                lbBrowserLink.SelectedItem = "Favorites"
                             Case "Media"
                                 lbBrowserLink.SelectedItem = "Media Player"
                             Case "News"

@@ -70,12 +70,14 @@ Partial Class frmAbout
         Me.lblTorbeTor.ForeColor = System.Drawing.Color.MediumBlue
         Me.lblTorbeTor.Location = New System.Drawing.Point(-7, 1)
         Me.lblTorbeTor.Name = "lblTorbeTor"
-        Me.lblTorbeTor.Size = New System.Drawing.Size(288, 48)
+        Me.lblTorbeTor.Size = New System.Drawing.Size(288, 57)
         Me.lblTorbeTor.TabIndex = 6
         Me.lblTorbeTor.Text = "TorbeTor"
         '
         'txtAbout
         '
+        Me.txtAbout.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me.txtAbout.BackColor = System.Drawing.Color.LightSteelBlue
         Me.txtAbout.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.txtAbout.Location = New System.Drawing.Point(8, 80)
@@ -235,6 +237,7 @@ Partial Class frmAbout
         '
         'lblInstallPath
         '
+        Me.lblInstallPath.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me.lblInstallPath.BackColor = System.Drawing.Color.Transparent
         Me.lblInstallPath.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblInstallPath.ForeColor = System.Drawing.Color.Black
@@ -245,6 +248,7 @@ Partial Class frmAbout
         '
         'lblInstallPathText
         '
+        Me.lblInstallPathText.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me.lblInstallPathText.BackColor = System.Drawing.Color.Transparent
         Me.lblInstallPathText.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblInstallPathText.ForeColor = System.Drawing.Color.MediumBlue
@@ -261,7 +265,7 @@ Partial Class frmAbout
         Me.lblVersion.ForeColor = System.Drawing.Color.SteelBlue
         Me.lblVersion.Location = New System.Drawing.Point(0, 48)
         Me.lblVersion.Name = "lblVersion"
-        Me.lblVersion.Size = New System.Drawing.Size(280, 23)
+        Me.lblVersion.Size = New System.Drawing.Size(280, 26)
         Me.lblVersion.TabIndex = 9
         Me.lblVersion.Text = "Version 0.3.3"
         Me.lblVersion.TextAlign = System.Drawing.ContentAlignment.MiddleRight

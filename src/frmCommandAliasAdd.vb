@@ -40,6 +40,9 @@ Public Class frmCommandAliasAdd
                 If link = LinkType.web Then
                     'Web Link:
                     Me.rbtnWebLink.Checked = True
+                    ' Links opened in a new tab are stored with the "NewTab:" prefix. It sets the
+                    ' new-tab box and is removed, so the text box shows the bare address.
+                    Me.chkWebLinkOpenInNewTab.Checked = CStr(row.Item(2)).StartsWith("NewTab:")
                     ' When the flag is set, column 2 holds no usable target, so the text box is
                     ' left empty.
                     If row.Item(3) = True Then
@@ -47,7 +50,7 @@ Public Class frmCommandAliasAdd
                         Me.chkWebLinkFromCmdArg.Checked = True
                     Else
                         Me.chkWebLinkFromCmdArg.Checked = False
-                        Me.txtWebLink.Text = CStr(row.Item(2))
+                        Me.txtWebLink.Text = CStr(row.Item(2)).Replace("NewTab:", "")
                     End If
                 ElseIf link = LinkType.system Then
                     'System Link:

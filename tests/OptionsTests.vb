@@ -83,6 +83,11 @@ Public Class OptionsTests
             Dialogs.Raise(main.tbMain, "OnButtonClick", New ToolBarButtonClickEventArgs(button))
             Assert.Equal(2, main.tcMain.TabCount)
             Assert.Equal("Linked", main.tcMain.SelectedTab.Text)
+            tcMod.SetDefaults()
+            main.mnuFileNewWindow.PerformClick()
+            Dim window As frmMain = Application.OpenForms.OfType(Of frmMain).Last()
+            Assert.Equal("Local", window.tbMain.Buttons(window.tbMain.Buttons.Count - 1).Text)
+            window.Close()
         Finally
             main.Close()
             Reset()
@@ -113,6 +118,42 @@ Public Class OptionsTests
             ClickButton(main.tbAddressBar, "Go")
             Assert.True(main.pnlLeft.Visible)
             Assert.Same(main.tbpFavorites, main.tcSidebar.SelectedTab)
+        Finally
+            main.Close()
+            Reset()
+        End Try
+    End Sub
+
+    <Fact()>
+    Public Sub EditDialogsShowTheStoredLink()
+        Dim page As String = PageFile("<title>Aliased</title>")
+        Dim main As frmMain = OpenMain()
+        Try
+            Dim shown As New List(Of Object)
+            Dialogs.Answer(Sub(f)
+                               Dim options As frmOptions = CType(f, frmOptions)
+                               options.clbToolbarButtons.SelectedItem = "Favorites"
+                               options.btnToolbarBtnEdit.PerformClick()
+                               options.btnCancel.PerformClick()
+                           End Sub,
+                           Sub(f)
+                               shown.Add(CType(f, frmToolbarBtnAdd).lbBrowserLink.SelectedItem)
+                               f.Close()
+                           End Sub)
+            main.mnuToolsOptions.PerformClick()
+            tcMod.CommandAliasTbl.Rows.Add(tcMod.CommandAlias("n", LinkType.web, False, "NewTab:" & page))
+            tcMod.CommandAliasTbl.Rows.Add(tcMod.CommandAlias("a", LinkType.web, True, "NewTab:"))
+            For Each row As Integer In {tcMod.CommandAliasTbl.Rows.Count - 2, tcMod.CommandAliasTbl.Rows.Count - 1}
+                Dialogs.Answer(Sub(f)
+                                   Dim edit As frmCommandAliasAdd = CType(f, frmCommandAliasAdd)
+                                   shown.Add(edit.chkWebLinkOpenInNewTab.Checked & " " & edit.txtWebLink.Text)
+                                   edit.btnAddAlias.PerformClick()
+                               End Sub)
+                Dim dialog As New frmCommandAliasAdd(New frmOptions(main), frmCommandAliasAdd.actionType.Edit, row)
+                dialog.ShowDialog()
+            Next
+            Assert.Equal(New Object() {"Favorites", "True " & page, "True "}, shown)
+            Assert.Equal("NewTab:", tcMod.CommandAliasTbl.Rows(tcMod.CommandAliasTbl.Rows.Count - 1)(2))
         Finally
             main.Close()
             Reset()

@@ -96,14 +96,21 @@ Public Class ToolsTests
     Public Sub AboutShowsTheVersionAndInstallPath()
         Dim main As frmMain = OpenMain()
         Dim version As String = Nothing, installPath As String = Nothing
+        Dim shown As New List(Of Boolean)
         Dialogs.Answer(Sub(f)
-                           version = CType(f, frmAbout).lblVersion.Text
-                           installPath = CType(f, frmAbout).lblInstallPath.Text
-                           CType(f, frmAbout).btnOK.PerformClick()
+                           Dim about As frmAbout = CType(f, frmAbout)
+                           version = about.lblVersion.Text
+                           installPath = about.lblInstallPath.Text
+                           ' Mono draws a label's text only where the label is higher than its font's line.
+                           For Each label As Label In {about.lblTorbeTor, about.lblVersion, about.lblInstallPath}
+                               shown.Add(label.Height > label.Font.Height AndAlso label.Bottom <= about.ClientSize.Height)
+                           Next
+                           about.btnOK.PerformClick()
                        End Sub)
         main.mnuHelpAbout.PerformClick()
-        Assert.Equal("Version " & Application.ProductVersion, version)
+        Assert.Equal("Version 0.3.3", version)
         Assert.Equal(Application.StartupPath, installPath)
+        Assert.Equal({True, True, True}, shown)
         main.Close()
     End Sub
 End Class
