@@ -119,6 +119,7 @@ Public Class ucDownloadPanel
 
     Private Sub UpdateUI()
 
+        Dim selected As Integer = lbDownloads.SelectedIndex
         If lbDownloads.Items.Count > 0 Then
             ' Items are removed from the end so the remaining indices stay valid.
             For i As Integer = lbDownloads.Items.Count - 1 To 0 Step -1
@@ -133,6 +134,8 @@ Public Class ucDownloadPanel
                 lbDownloads.Items.Add(tcMod.DownloadManager.GetInfo(i).URL)
             Next
         End If
+        ' The chosen row is kept, so Pause, Resume, Remove and the file bar still act on it.
+        If selected < lbDownloads.Items.Count Then lbDownloads.SelectedIndex = selected
 
     End Sub
 

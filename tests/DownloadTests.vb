@@ -45,6 +45,35 @@ Public Class DownloadTests
     End Sub
 
     <Fact()>
+    Public Sub PanelPausesTheRunningDownloadChosenBeforeItsStatusEvents()
+        Using server As New PageServer()
+            server.Pages("/slow.bin") = Payload(200000)
+            server.Delay = 40
+            Dim dest As String = TempPath(".bin")
+            Dim main As frmMain = OpenMain()
+            Dialogs.Raise(main, "pbDownloads_Click", main.pbDownloads, EventArgs.Empty)
+            Dialogs.Answer(Dialogs.Type(server.Url("/slow.bin")), Dialogs.FileName(dest), Dialogs.Click("OK"))
+            main.downloadPanel.btnAdd.PerformClick()
+            Dim list As ListBox = main.downloadPanel.lbDownloads
+            list.SelectedIndex = list.Items.IndexOf(server.Url("/slow.bin"))
+            WaitFor(Function() File.Exists(dest) AndAlso New FileInfo(dest).Length > 40000)
+            main.downloadPanel.btnPause.PerformClick()
+            Dim stopped As Long = -1
+            WaitFor(Function()
+                        Dim length As Long = New FileInfo(dest).Length
+                        Thread.Sleep(300)
+                        If length = New FileInfo(dest).Length Then stopped = length
+                        Return stopped >= 0
+                    End Function)
+            Assert.InRange(stopped, 40001, 199999)
+            Dim percent As Integer = tcMod.DownloadManager.GetInfo(list.SelectedIndex).PercentComplete
+            Assert.InRange(percent, 20, 99)
+            Assert.Equal(percent, main.downloadPanel.pbSelectedFile.Value)
+            main.Close()
+        End Using
+    End Sub
+
+    <Fact()>
     Public Sub BatchManagerDownloadsEachAddressIntoTheFolder()
         Using server As New PageServer()
             server.Pages("/a.txt") = Payload(5000)
