@@ -898,7 +898,6 @@ Partial Class frmMain
         'tbbFiller1
         '
         Me.tbbFiller1.Enabled = False
-        Me.tbbFiller1.Text = " "
         '
         'tbbFiller2
         '

@@ -34,6 +34,8 @@ Namespace Global.Dualass.DownloadManager
             Else
                 Location = New Point(corner.X + anchorControl.Width - Width, corner.Y + anchorControl.Height)
             End If
+            ' It stays on the screen where its icon is nearer the left edge than its width.
+            Left = Math.Max(Left, Screen.FromControl(anchorControl).WorkingArea.Left)
             Owner = anchorControl.FindForm()
             MyBase.Show()
         End Sub

@@ -24,6 +24,19 @@ Public Class SidebarTests
     End Sub
 
     <Fact()>
+    Public Sub NewsAndMediaControlsStayWithinTheirPagesAtTheSidebarWidth()
+        Dim main As frmMain = OpenMain()
+        ClickButton(main.tbMain, "News")
+        ClickButton(main.tbMain, "Media")
+        Application.DoEvents()
+        For Each c As Control In New Control() {main.lblRSSLast, main.btnRSSEdit, main.tbMediaVolume, main.btnMediaMute}
+            Assert.True(c.Left + c.Width \ 2 < c.Parent.ClientSize.Width, c.Name & " lies outside its page")
+        Next
+        Assert.True(main.lblRSSNext.Top >= main.txtRSSDescription.Bottom, "the news row lies under the description")
+        main.Close()
+    End Sub
+
+    <Fact()>
     Public Sub FavoriteShortcutIsReadAndOpened()
         Using server As New PageServer()
             server.Add("/fav.html", "<title>Favorite</title>")
