@@ -10,7 +10,7 @@ Public Class PageServer
     Public ReadOnly Pages As New Dictionary(Of String, Byte())
     Public ReadOnly Requests As New List(Of String)
     Public ReadOnly Port As Integer
-    ''' <summary>Milliseconds before each 4 KB of a body; 0 sends it at once.</summary>
+    ''' <summary>Milliseconds before each 4 KB of a body; 0 sends it without waiting.</summary>
     Public Delay As Integer
     Private ReadOnly listener As New HttpListener
     Private ReadOnly oldProxy As IWebProxy = WebRequest.DefaultWebProxy
@@ -60,11 +60,10 @@ Public Class PageServer
             context.Response.StatusCode = 206
         End If
         context.Response.ContentLength64 = body.Length
-        Dim chunk As Integer = If(Delay > 0, 4096, Math.Max(body.Length, 1))
         Try
-            For start As Integer = 0 To body.Length - 1 Step chunk
+            For start As Integer = 0 To body.Length - 1 Step 4096
                 Threading.Thread.Sleep(Delay)
-                context.Response.OutputStream.Write(body, start, Math.Min(chunk, body.Length - start))
+                context.Response.OutputStream.Write(body, start, Math.Min(4096, body.Length - start))
             Next
             context.Response.Close()
         Catch ex As Exception
