@@ -248,9 +248,11 @@ Public Class frmOptions
 
         If lbPBAllowedSites.Items.Count > 0 Then
             If MsgBox("Are you sure you wish to delete all " & lbPBAllowedSites.Items.Count & " sites in the popup-allowed list?", 36, "Popup Blocker") = MsgBoxResult.Yes Then
+                lbPBAllowedSites.BeginUpdate()
                 For intCounter = lbPBAllowedSites.Items.Count - 1 To 0 Step -1
                     lbPBAllowedSites.Items.RemoveAt(intCounter)
                 Next
+                lbPBAllowedSites.EndUpdate()
             End If
         End If
     End Sub

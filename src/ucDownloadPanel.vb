@@ -120,6 +120,9 @@ Public Class ucDownloadPanel
     Private Sub UpdateUI()
 
         Dim selected As Integer = lbDownloads.SelectedIndex
+        Dim top As Integer = lbDownloads.TopIndex
+        ' No paint while rebuilding: Mono's ListBox would paint a scrolled list's removed rows.
+        lbDownloads.BeginUpdate()
         If lbDownloads.Items.Count > 0 Then
             ' Items are removed from the end so the remaining indices stay valid.
             For i As Integer = lbDownloads.Items.Count - 1 To 0 Step -1
@@ -134,8 +137,11 @@ Public Class ucDownloadPanel
                 lbDownloads.Items.Add(tcMod.DownloadManager.GetInfo(i).URL)
             Next
         End If
-        ' The chosen row is kept, so Pause, Resume, Remove and the file bar still act on it.
+        ' The chosen row and the scroll position are kept, so Pause, Resume, Remove and the file bar
+        ' still act on that row, and the scroll bar reaches lower rows while a download runs.
         If selected < lbDownloads.Items.Count Then lbDownloads.SelectedIndex = selected
+        If top < lbDownloads.Items.Count Then lbDownloads.TopIndex = top
+        lbDownloads.EndUpdate()
 
     End Sub
 

@@ -52,10 +52,19 @@ Public Class DownloadTests
             Dim dest As String = TempPath(".bin")
             Dim main As frmMain = OpenMain()
             Dialogs.Raise(main, "pbDownloads_Click", main.pbDownloads, EventArgs.Empty)
-            Dialogs.Answer(Dialogs.Type(server.Url("/slow.bin")), Dialogs.FileName(dest), Dialogs.Click("OK"))
+            ' Four finished downloads above it make the list scroll to the chosen one.
+            For i As Integer = 1 To 4
+                Dim done As String = TempPath(".bin")
+                server.Pages("/done" & i & ".bin") = Payload(1000)
+                Dialogs.Answer(Dialogs.Type(server.Url("/done" & i & ".bin")), Dialogs.FileName(done))
+                main.downloadPanel.btnAdd.PerformClick()
+                WaitFor(Function() File.Exists(done) AndAlso New FileInfo(done).Length = 1000)
+            Next
+            Dialogs.Answer(Dialogs.Type(server.Url("/slow.bin")), Dialogs.FileName(dest))
             main.downloadPanel.btnAdd.PerformClick()
             Dim list As ListBox = main.downloadPanel.lbDownloads
-            list.SelectedIndex = list.Items.IndexOf(server.Url("/slow.bin"))
+            list.SelectedIndex = list.Items.Count - 1
+            Assert.Equal(server.Url("/slow.bin"), list.SelectedItem)
             WaitFor(Function() File.Exists(dest) AndAlso New FileInfo(dest).Length > 40000)
             main.downloadPanel.btnPause.PerformClick()
             Dim stopped As Long = -1
@@ -69,6 +78,7 @@ Public Class DownloadTests
             Dim percent As Integer = tcMod.DownloadManager.GetInfo(list.SelectedIndex).PercentComplete
             Assert.InRange(percent, 20, 99)
             Assert.Equal(percent, main.downloadPanel.pbSelectedFile.Value)
+            Assert.False(main.IsDisposed)
             main.Close()
         End Using
     End Sub

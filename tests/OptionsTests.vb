@@ -184,6 +184,32 @@ Public Class OptionsTests
     End Sub
 
     <Fact()>
+    Public Sub RemoveAllEmptiesAScrolledListOfAllowedSites()
+        Dim main As frmMain = OpenMain()
+        Dim list As ListBox = Nothing
+        Try
+            Dialogs.Answer(Sub(f)
+                               Dim options As frmOptions = CType(f, frmOptions)
+                               list = options.lbPBAllowedSites
+                               For i As Integer = 1 To 20
+                                   options.txtPBAddAllowedSite.Text = "site" & i & ".example"
+                                   options.btnPBAddAllowedSite.PerformClick()
+                               Next
+                               list.SelectedIndex = 19
+                               Application.DoEvents()
+                               options.btnPBRemoveAllAllowedSites.PerformClick()
+                               options.btnCancel.PerformClick()
+                           End Sub, Dialogs.Click("Yes"))
+            main.mnuPopupBlockedEditOptions.PerformClick()
+            Assert.Equal(0, list.Items.Count)
+            Assert.False(main.IsDisposed)
+        Finally
+            main.Close()
+            Reset()
+        End Try
+    End Sub
+
+    <Fact()>
     Public Sub GeckoEngineOpensMozillaTabs()
         tcMod.DefaultEngine = "Gecko"
         Dim main As New frmMain()
