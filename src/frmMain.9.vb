@@ -64,19 +64,13 @@ Partial Public Class frmMain
                 SelectedBrowser.Focus()
             Else
                 AddBrowserTab()
-                Dim bIE As AxSHDocVw.AxWebBrowser
-                ' The cast to AxWebBrowser means this path works only when the last page's control
-                ' at browserIE's index is an IE browser.
-                bIE = tcMain.TabPages(tcMain.TabCount - 1).Controls(tcMain.TabPages(tcMain.TabCount - 1).Controls.GetChildIndex(browserIE))
-                bIE.Navigate(URL)
-                bIE.Focus()
+                SelectedBrowser.Navigate(URL)
+                SelectedBrowser.Focus()
             End If
         Else
             AddBrowserTab()
-            Dim bIE As AxSHDocVw.AxWebBrowser
-            bIE = tcMain.TabPages(tcMain.TabCount - 1).Controls(tcMain.TabPages(tcMain.TabCount - 1).Controls.GetChildIndex(browserIE))
-            bIE.Navigate(URL)
-            bIE.Focus()
+            SelectedBrowser.Navigate(URL)
+            SelectedBrowser.Focus()
         End If
     End Sub
 
@@ -86,10 +80,8 @@ Partial Public Class frmMain
             Exit Sub
         End If
         AddBrowserTab()
-        Dim bIE As AxSHDocVw.AxWebBrowser
-        bIE = tcMain.TabPages(tcMain.TabCount - 1).Controls(tcMain.TabPages(tcMain.TabCount - 1).Controls.GetChildIndex(browserIE))
-        bIE.Navigate(URL)
-        bIE.Focus()
+        SelectedBrowser.Navigate(URL)
+        SelectedBrowser.Focus()
     End Sub
 
     Private Sub NavigateNewWindow(ByVal URL As String)

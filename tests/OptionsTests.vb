@@ -220,7 +220,13 @@ Public Class OptionsTests
             Assert.True(main.IsBrowserMoz(main.SelectedBrowser()))
             main.btnAddTab.PerformClick()
             Assert.True(main.IsBrowserMoz(main.SelectedBrowser()))
-            main.SelectedBrowser().Navigate(PageFile("<title>Gecko page</title>"))
+            ' File > Import opens each address in a new tab of the default engine.
+            Dim links As String = TempPath(".tln")
+            File.WriteAllLines(links, {"TC Links File:", PageFile("<title>Gecko page</title>")})
+            Dialogs.Answer(Dialogs.FileName(links))
+            main.mnuFileImport.PerformClick()
+            Assert.Equal(3, main.tcMain.TabCount)
+            Assert.True(main.IsBrowserMoz(main.SelectedBrowser()))
             Assert.Equal("Gecko page", main.tcMain.SelectedTab.Text)
         Finally
             main.Close()
