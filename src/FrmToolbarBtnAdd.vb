@@ -172,6 +172,7 @@ Public Class frmToolbarBtnAdd
             End If
 
         End With
+        ofdSystemLink.Dispose()
 
     End Sub
 

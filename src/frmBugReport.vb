@@ -91,6 +91,10 @@ Public Class frmBugReport
                 Me.Close()
             Catch ex As Exception
                 MsgBox(ex.ToString)
+                ' The text is kept and the report can be sent again.
+                btnSubmit.Enabled = True
+            Finally
+                If TcWC IsNot Nothing Then TcWC.Dispose()
             End Try
         Else
             MsgBox("Please enter a bug/comment description before submitting report.", MsgBoxStyle.Information, "Bug/Comment Report")

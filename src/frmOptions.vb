@@ -119,8 +119,8 @@ Public Class frmOptions
 
 
         ' This is called after the tab settings are stored, so the tabbed interface is rebuilt
-        ' from the new values.
-        sendingForm.UpdateTabbedUI(True, True)
+        ' from the new values. An options form opened without a main window has none to rebuild.
+        If sendingForm IsNot Nothing Then sendingForm.UpdateTabbedUI(True, True)
 
 
     End Sub
@@ -306,7 +306,7 @@ Public Class frmOptions
             For intCounter = 0 To tcMod.CommandAliasTbl.Rows.Count - 1
                 ' Each list row holds one string per CommandAliasTbl column, in column order, so
                 ' it matches the five column headers.
-                Dim aryCmdAlias(tcMod.CommandAliasTbl.Rows(intCounter).ItemArray.Length) As String
+                Dim aryCmdAlias(tcMod.CommandAliasTbl.Rows(intCounter).ItemArray.Length - 1) As String
                 For intCounter2 = 0 To tcMod.CommandAliasTbl.Rows(intCounter).ItemArray.GetLength(0) - 1
                     aryCmdAlias(intCounter2) = tcMod.CommandAliasTbl.Rows(intCounter)(intCounter2).ToString
                 Next
@@ -321,10 +321,13 @@ Public Class frmOptions
 #Region "Browser Engine Tab"
     Private Sub rbtnGecko_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbtnGecko.CheckedChanged
 
+        ' Only choosing Gecko checks the control; the same event fires when choosing IE unchecks it.
+        If Not rbtnGecko.Checked Then Exit Sub
         Try
             'check if the control is installed
             Dim objGecko As New AxMOZILLACONTROLLib.AxMozillaBrowser
             objGecko.GoHome()
+            objGecko.Dispose()
         Catch ex As Exception
             MsgBox("The Mozilla Gecko control does not seem to be installed.  Please download it from http://downloads.example/mozilla/MozillaControl1712.exe.", 64, "Mozilla Engine")
             rbtnIE.Checked = True

@@ -47,10 +47,11 @@ Partial Public Class frmSystemTools
             'Also clear the lbProgs list to ensure that there is no duplication
             lbProgs.Items.Clear()
 
-            ' Both keys are opened writable. A missing key (Nothing) or denied access ends the
-            ' refresh in the outer Catch, which shows nothing and leaves lbProgs empty.
-            LocalMachine = Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True)
-            CurrentUser = registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True)
+            ' Both keys are opened for reading, which needs no administrator rights. A missing key
+            ' (Nothing) ends the refresh in the outer Catch, which shows nothing and leaves lbProgs
+            ' empty.
+            LocalMachine = Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run")
+            CurrentUser = registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run")
 
             NumKeysLocal = LocalMachine.ValueCount
             NumKeysCurrentUser = CurrentUser.ValueCount
@@ -85,6 +86,8 @@ Partial Public Class frmSystemTools
             Catch ex As Exception
                 MsgBox(ex.Message)
             End Try
+            LocalMachine.Close()
+            CurrentUser.Close()
         Catch ex As Exception
         End Try
 
@@ -92,16 +95,18 @@ Partial Public Class frmSystemTools
 
     Private Sub btnSPAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSPAdd.Click
         Dim regkey As Microsoft.Win32.RegistryKey
-        If rbSPAddCurrentUser.Checked = True Then
-            regkey = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True)
-        Else
-            regkey = Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True)
-        End If
-
         Dim newValue As String = txtSPAddName.Text
         Dim FilePath As String = txtSPAddPath.Text
 
         Try
+            ' Opening the all-users key for writing needs administrator rights; a refusal is shown
+            ' below.
+            If rbSPAddCurrentUser.Checked = True Then
+                regkey = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True)
+            Else
+                regkey = Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True)
+            End If
+
             ' SetValue replaces any existing value with the same name, so adding a duplicate name
             ' overwrites that entry's path.
             regkey.SetValue(newValue, FilePath)
@@ -119,6 +124,8 @@ Partial Public Class frmSystemTools
 
         Catch ex As Exception
             MsgBox("Error - could not add " & newValue & "to the system startup: " & ex.Message, , "TorbeTor System Cleanup")
+        Finally
+            If regkey IsNot Nothing Then regkey.Close()
         End Try
 
     End Sub
@@ -173,14 +180,14 @@ Partial Public Class frmSystemTools
 
         ' The hive name sits after the "HKEY_" prefix, at index 5, so a match is always greater
         ' than 0. If the label matches neither hive, regkey stays Nothing and the exception from
-        ' DeleteValue lands in the Catch below.
-        If lblSPKey.Text.IndexOf("LOCAL_MACHINE", StringComparison.OrdinalIgnoreCase) > 0 Then
-            regkey = registry.LocalMachine.OpenSubKey(remvalue, True)
-        ElseIf lblSPKey.Text.IndexOf("CURRENT_USER", StringComparison.OrdinalIgnoreCase) > 0 Then
-            regkey = registry.CurrentUser.OpenSubKey(remvalue, True)
-        End If
-
+        ' DeleteValue lands in the Catch below, as does a refused opening of the all-users key.
         Try
+            If lblSPKey.Text.IndexOf("LOCAL_MACHINE", StringComparison.OrdinalIgnoreCase) > 0 Then
+                regkey = registry.LocalMachine.OpenSubKey(remvalue, True)
+            ElseIf lblSPKey.Text.IndexOf("CURRENT_USER", StringComparison.OrdinalIgnoreCase) > 0 Then
+                regkey = registry.CurrentUser.OpenSubKey(remvalue, True)
+            End If
+
             regkey.DeleteValue(CType(lbProgs.SelectedItem, String))
             MsgBox("Program removed from system startup.", MsgBoxStyle.Information, "TorbeTor System Cleanup")
             GetStartupProgs()
@@ -202,9 +209,10 @@ Partial Public Class frmSystemTools
     End Sub
 
     Private Sub lbProgs_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lbProgs.SelectedIndexChanged
+        ' After the list is cleared or deselected, SelectedIndex is -1 and there is no row to show.
+        ' Reloading then would start a second reload inside the one that cleared the list.
+        If lbProgs.SelectedIndex = -1 Then Exit Sub
         Try
-            ' After the list is cleared or deselected, SelectedIndex is -1 and the array access
-            ' throws. The Catch then reloads the list.
             lblSPKey.Text = SPPathName(lbProgs.SelectedIndex)
             lblSPDirectory.Text = SPData(lbProgs.SelectedIndex)
         Catch ex As Exception
@@ -251,6 +259,7 @@ Partial Public Class frmSystemTools
     ''' </summary>
     Private Sub GetCookies()
         tvCookies.Nodes.Clear()
+        CookiesCurrentNode = Nothing
         ' The root node has no Tag, so View and Delete do nothing while it is selected.
         tvCookies.Nodes.Add("Cookies")
         tvCookies.Nodes.Item(0).ImageIndex = 20
@@ -287,7 +296,7 @@ Partial Public Class frmSystemTools
     End Sub
 
     Private Sub tvCookies_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tvCookies.DoubleClick
-        If Not (CookiesCurrentNode.Tag = Nothing) Then Process.Start(CookiesCurrentNode.Tag)
+        If Not (CookiesCurrentNode Is Nothing) AndAlso Not (CookiesCurrentNode.Tag = Nothing) Then Process.Start(CookiesCurrentNode.Tag)
     End Sub
 
     Private Sub tvCookies_AfterSelect(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles tvCookies.AfterSelect

@@ -33,6 +33,14 @@ Public Class OptionsTests
                            End Sub)
             main.mnuToolsOptions.PerformClick()
             Assert.Equal(page, tcMod.Homepage)
+            ' An options form opened without a main window stores its settings too.
+            Dim alone As New frmOptions()
+            alone.Show()
+            alone.chkHomepageDefault.Checked = True
+            alone.btnApply.PerformClick()
+            alone.Close()
+            tcMod.LoadOptions()
+            Assert.Equal("", tcMod.Homepage)
         Finally
             main.Close()
             Reset()

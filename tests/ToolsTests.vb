@@ -49,6 +49,13 @@ Public Class ToolsTests
             Assert.False(File.Exists(reports))
             report.txtEmail.Text = "someone@example.org"
             report.txtReport.Text = "The back button stays grey."
+            ' A server that cannot be reached leaves the report open to be sent again.
+            Dim reachable As IWebProxy = WebRequest.DefaultWebProxy
+            WebRequest.DefaultWebProxy = New WebProxy("http://127.0.0.1:1")
+            Dialogs.Answer(Dialogs.Click("OK"))
+            report.btnSubmit.PerformClick()
+            Assert.True(report.btnSubmit.Enabled)
+            WebRequest.DefaultWebProxy = reachable
             Dialogs.Answer(Dialogs.Click("OK"))
             report.btnSubmit.PerformClick()
             Dim posted As String = File.ReadAllText(reports)
