@@ -44,6 +44,8 @@ Public Class frmDownloadManager
 
 
     Private Sub btnEditURL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEditURL.Click
+        ' With no URL chosen there is nothing to edit.
+        If lbDownloads.SelectedIndex = -1 Then Exit Sub
         Dim input As New Download.InputBox(Me)
         If input.ShowDialog("Enter the new value for this URL.", "Edit File", CStr(lbDownloads.SelectedItem), False) = Windows.Forms.DialogResult.OK Then
             'The index will be lost when the item is removed, save it.

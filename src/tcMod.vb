@@ -87,7 +87,12 @@ Module tcMod
             Dim filSettings As New System.IO.FileStream(Application.StartupPath & "\settings.tco", IO.FileMode.Open)
             If filSettings.Length > 0 Then
                 Dim frmReader As New Runtime.Serialization.Formatters.Binary.BinaryFormatter
-                Dim SettingsArray() As Object = CType(frmReader.Deserialize(filSettings), Object())
+                ' A file that cannot be read back leaves the array empty, so the defaults are used.
+                Dim SettingsArray() As Object = {}
+                Try
+                    SettingsArray = CType(frmReader.Deserialize(filSettings), Object())
+                Catch ex As Exception
+                End Try
                 If SettingsArray.Length > 13 Then
                     Try
                         DefaultEngine = CType(SettingsArray(0), String)
@@ -349,10 +354,12 @@ Module tcMod
         sw.Close()
     End Sub
     Public Function GetErrorLog() As String
-        If IO.File.Exists(Application.StartupPath & "\errorLog.tce") Then
+        If IO.File.Exists("log.txt") Then
             Try
                 Dim sr As System.IO.StreamReader = System.IO.File.OpenText("log.txt")
-                Return sr.ReadToEnd
+                Dim log As String = sr.ReadToEnd
+                sr.Close()
+                Return log
             Catch ex As Exception
                 Return "Error accessing error log."
             End Try
@@ -375,6 +382,7 @@ Module tcMod
         Public fileName As String
         Private append As Boolean
         Public paused As Boolean
+        Public thread As Thread
 
 
 #Region " Component Designer generated code "
@@ -456,8 +464,8 @@ Module tcMod
             Me.fileName = FileName
             Me.append = Append
             If Asyncrhonous Then
-                Dim t As New Thread(AddressOf Me._Download)
-                t.Start()
+                thread = New Thread(AddressOf Me._Download)
+                thread.Start()
             Else
                 Me._Download()
             End If
@@ -482,7 +490,7 @@ Module tcMod
                             state.Response.Close()
                             req = WebRequest.Create(Me.url)
                             req.Method = "GET"
-                            req.AddRange(existing, CType(state.Response.ContentLength, Int32) - 1)
+                            req.AddRange(existing)
                             state.Response = req.GetResponse()
                             state.OutputStream = New FileStream(Me.fileName, FileMode.Append)
                             state.BytesRead = existing
@@ -505,55 +513,68 @@ Module tcMod
                 ' But this thread waits at WaitOne until the event handler is done,
                 ' so it can still throw any exceptions.
                 Me.ev.WaitOne()
+                If Not state.Failure Is Nothing Then Throw state.Failure
             Catch e As Exception
-                Throw e
+                ' Nothing waits for this thread, so an error ends the download in the error log.
+                ErrorLogAdd(e.ToString)
             End Try
         End Sub
 
 
         Private Sub GotData(ByVal ar As IAsyncResult)
             Dim state As HTTPDownloadState = ar.AsyncState
-            Dim nBytes As Integer = state.InputStream.EndRead(ar)
-            If nBytes > 0 Then
-                state.OutputStream.Write(state.Data, 0, nBytes)
-                state.BytesRead += nBytes
-            End If
-            If Me.paused Then
+            Try
+                Dim nBytes As Integer = state.InputStream.EndRead(ar)
+                If nBytes > 0 Then
+                    state.OutputStream.Write(state.Data, 0, nBytes)
+                    state.BytesRead += nBytes
+                End If
+                If Me.paused Then
+                    state.OutputStream.Close()
+                    If Not state.DontCloseInputStream AndAlso Not state.InputStream Is Nothing Then
+                        state.InputStream.Close()
+                    End If
+                    If Not state.Response Is Nothing Then
+                        state.Response.Close()
+                    End If
+                    Me.paused = False
+                    Me.ev.Set()
+                    Exit Sub
+                End If
+                ' A length of -1 is unknown: then only the end of the stream ends the download, and
+                ' what was read is the total.
+                If state.Response.ContentLength <> -1 AndAlso state.BytesRead >= state.TotalBytes Then
+                    ' Set nBytes = 0 to force flow to fall below
+                    ' and do the same as if the last read returned 0 bytes.
+                    nBytes = 0
+                End If
+                If nBytes = 0 AndAlso state.Response.ContentLength = -1 Then state.TotalBytes = state.BytesRead
+                If Me.SynchronizingObject Is Nothing Then
+                    OnDownloadStatus(state.PercentComplete, state.BytesRead, state.TotalBytes)
+                Else
+                    Dim d As DownloadStatusDelegate = New DownloadStatusDelegate(AddressOf OnDownloadStatus)
+                    Dim args As Object() = New Object(2) {state.PercentComplete, state.BytesRead, state.TotalBytes}
+                    Me.SynchronizingObject.Invoke(d, args)
+                End If
+                If nBytes > 0 Then
+                    state.InputStream.BeginRead(state.Data, 0, state.Data.Length, AddressOf GotData, state)
+                Else
+                    state.OutputStream.Close()
+                    If Not state.DontCloseInputStream AndAlso Not state.InputStream Is Nothing Then
+                        state.InputStream.Close()
+                    End If
+                    If Not state.Response Is Nothing Then
+                        state.Response.Close()
+                    End If
+                    ev.Set()
+                End If
+            Catch ex As Exception
+                ' The download thread wakes and throws it; the file is closed for a later resume.
+                state.Failure = ex
                 state.OutputStream.Close()
-                If Not state.DontCloseInputStream AndAlso Not state.InputStream Is Nothing Then
-                    state.InputStream.Close()
-                End If
-                If Not state.Response Is Nothing Then
-                    state.Response.Close()
-                End If
-                Me.paused = False
-                Me.ev.Set()
-                Exit Sub
-            End If
-            If state.BytesRead >= state.TotalBytes Then
-                ' Set nBytes = 0 to force flow to fall below
-                ' and do the same as if the last read returned 0 bytes.
-                nBytes = 0
-            End If
-            If Me.SynchronizingObject Is Nothing Then
-                OnDownloadStatus(state.PercentComplete, state.BytesRead, state.TotalBytes)
-            Else
-                Dim d As DownloadStatusDelegate = New DownloadStatusDelegate(AddressOf OnDownloadStatus)
-                Dim args As Object() = New Object(2) {state.PercentComplete, state.BytesRead, state.TotalBytes}
-                Me.SynchronizingObject.Invoke(d, args)
-            End If
-            If nBytes > 0 Then
-                state.InputStream.BeginRead(state.Data, 0, state.Data.Length, AddressOf GotData, state)
-            Else
-                state.OutputStream.Close()
-                If Not state.DontCloseInputStream AndAlso Not state.InputStream Is Nothing Then
-                    state.InputStream.Close()
-                End If
-                If Not state.Response Is Nothing Then
-                    state.Response.Close()
-                End If
+                state.Response.Close()
                 ev.Set()
-            End If
+            End Try
         End Sub
 
 
@@ -647,9 +668,12 @@ Module tcMod
         End Property
         Private _totalBytes As Integer
 
+        ''' <summary>An error in the read callback, for the download thread to throw.</summary>
+        Public Failure As Exception
+
         Public Function PercentComplete() As Integer
             If Me.TotalBytes > 0 Then
-                Return (Me.BytesRead * 100) \ Me.TotalBytes
+                Return (CLng(Me.BytesRead) * 100) \ Me.TotalBytes
             Else
                 Return 0
             End If
@@ -699,6 +723,8 @@ Module tcMod
         Public Sub CancelDownload(ByVal DownloadID As Integer)
             Dim dl As TCDownloader = Me.Downloads.Item(DownloadID)
             dl.Pause()
+            ' The download's thread closes the file once it sees the flag; the file is deleted after.
+            If Not dl.thread Is Nothing Then dl.thread.Join()
             If IO.File.Exists(Downloads.Item(DownloadID).fileName) Then
                 IO.File.Delete(Downloads.Item(DownloadID).fileName)
             End If

@@ -25,7 +25,7 @@ Namespace Global.Dualass.DownloadManager
         Public Shadows Sub Show()
             If anchorControl.IsDisposed Then Exit Sub
             If anchorControl.InvokeRequired Then
-                anchorControl.Invoke(New MethodInvoker(AddressOf Show))
+                anchorControl.BeginInvoke(New MethodInvoker(AddressOf Show))
                 Exit Sub
             End If
             Dim corner As Point = anchorControl.PointToScreen(Point.Empty)

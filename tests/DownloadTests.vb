@@ -38,8 +38,46 @@ Public Class DownloadTests
             main.downloadPanel.btnAdd.PerformClick()
             WaitFor(Function() New FileInfo(dest).Length = 100000)
             Assert.Equal(server.Pages("/big.bin"), File.ReadAllBytes(dest))
-            Assert.Contains("/big.bin bytes=30000-99999", server.Requests)
+            Assert.Contains("/big.bin bytes=30000-", server.Requests)
             Assert.Contains(server.Url("/big.bin"), main.downloadPanel.lbDownloads.Items.Cast(Of String))
+            ' Resuming the finished file asks only for what follows it.
+            main.downloadPanel.lbDownloads.SelectedIndex = main.downloadPanel.lbDownloads.Items.Count - 1
+            main.downloadPanel.btnResume.PerformClick()
+            WaitFor(Function() server.Requests.Contains("/big.bin bytes=100000-"))
+            Assert.Equal(100000, New FileInfo(dest).Length)
+            main.Close()
+        End Using
+    End Sub
+
+    <Fact()>
+    Public Sub PanelDownloadsLargeFilesAndFilesOfUnknownLength()
+        Using server As New PageServer()
+            Dim main As frmMain = OpenMain()
+            Dialogs.Raise(main, "pbDownloads_Click", main.pbDownloads, EventArgs.Empty)
+            For Each size As Integer In {22000000, 100000}
+                server.Pages("/file.bin") = Payload(size)
+                server.NoLength = size < 1000000
+                Dim dest As String = TempPath(".bin")
+                Dialogs.Answer(Dialogs.Type(server.Url("/file.bin")), Dialogs.FileName(dest))
+                main.downloadPanel.btnAdd.PerformClick()
+                WaitFor(Function() tcMod.DownloadManager.GetInfo(tcMod.DownloadManager.Downloads.Count - 1).PercentComplete = 100, 60)
+                Assert.Equal(size, New FileInfo(dest).Length)
+            Next
+            main.Close()
+        End Using
+    End Sub
+
+    <Fact()>
+    Public Sub PanelDownloadThatFailsIsWrittenToTheErrorLog()
+        Using server As New PageServer()
+            Dim main As frmMain = OpenMain()
+            Dim logged As Integer = tcMod.GetErrorLog().Length
+            Dialogs.Raise(main, "pbDownloads_Click", main.pbDownloads, EventArgs.Empty)
+            Dialogs.Answer(Dialogs.Type(server.Url("/missing.bin")), Dialogs.FileName(TempPath(".bin")))
+            main.downloadPanel.btnAdd.PerformClick()
+            WaitFor(Function() tcMod.GetErrorLog().Length > logged)
+            Assert.Contains("(404)", tcMod.GetErrorLog().Substring(logged))
+            Assert.False(main.IsDisposed)
             main.Close()
         End Using
     End Sub
@@ -93,6 +131,11 @@ Public Class DownloadTests
             Dim manager As frmDownloadManager = Application.OpenForms.OfType(Of frmDownloadManager)().Last()
             Dialogs.Answer(Dialogs.Type(server.Url("/a.txt")))
             manager.btnAddURL.PerformClick()
+            ' Edit with no address chosen changes nothing.
+            manager.lbDownloads.SelectedIndex = -1
+            Dialogs.Answer(Dialogs.Type(server.Url("/b.txt")))
+            manager.btnEditURL.PerformClick()
+            Assert.Equal({server.Url("/a.txt")}, manager.lbDownloads.Items.Cast(Of String))
             manager.lbDownloads.Items.Add(server.Url("/b.txt"))
             Dim list As String = TempPath(".txt")
             Dialogs.Answer(Dialogs.FileName(list))

@@ -12,6 +12,8 @@ Public Class PageServer
     Public ReadOnly Port As Integer
     ''' <summary>Milliseconds before each 4 KB of a body; 0 sends it without waiting.</summary>
     Public Delay As Integer
+    ''' <summary>Sends bodies without their length, as a server that streams them does.</summary>
+    Public NoLength As Boolean
     Private ReadOnly listener As New HttpListener
     Private ReadOnly oldProxy As IWebProxy = WebRequest.DefaultWebProxy
 
@@ -59,7 +61,7 @@ Public Class PageServer
             body = body.Skip(first).ToArray()
             context.Response.StatusCode = 206
         End If
-        context.Response.ContentLength64 = body.Length
+        If NoLength Then context.Response.SendChunked = True Else context.Response.ContentLength64 = body.Length
         Try
             For start As Integer = 0 To body.Length - 1 Step 4096
                 Threading.Thread.Sleep(Delay)
