@@ -9,11 +9,11 @@ Partial Public Class frmMain
     ''' </summary>
     <System.Runtime.InteropServices.StructLayout(System.Runtime.InteropServices.LayoutKind.Sequential)> _
     Public Structure OLECMD
-        Public cmdID As Long
-        Public cmdf As UInt64
+        Public cmdID As UInt32
+        Public cmdf As UInt32
     End Structure
 
-    <System.Runtime.InteropServices.StructLayout(System.Runtime.InteropServices.LayoutKind.Sequential)> _
+    <System.Runtime.InteropServices.StructLayout(System.Runtime.InteropServices.LayoutKind.Sequential, CharSet:=System.Runtime.InteropServices.CharSet.Unicode)> _
     Public Structure OLECMDTEXT
         Public cmdtextf As UInt32
         Public cwActual As UInt32
@@ -32,9 +32,9 @@ Partial Public Class frmMain
         ''' SizeParamIndex 1 tells the marshaler that cCmds gives the element count of prgCmds.
         ''' </summary>
         Sub QueryStatus(ByRef pguidCmdGroup As Guid, ByVal cCmds As UInt32, <System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.LPArray, SizeParamIndex:=1)> _
-        ByVal prgCmds As OLECMD, ByRef pCmdText As OLECMDTEXT)
+        ByVal prgCmds() As OLECMD, ByRef pCmdText As OLECMDTEXT)
 
-        Sub Exec(ByRef pguidCmdGroup As Guid, ByVal nCmdId As Long, ByVal nCmdExecOpt As Long, _
+        Sub Exec(ByRef pguidCmdGroup As Guid, ByVal nCmdId As UInt32, ByVal nCmdExecOpt As UInt32, _
         ByRef pvaIn As Object, ByRef pvaOut As Object)
 
     End Interface

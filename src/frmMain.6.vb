@@ -69,39 +69,39 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub mnuToolsTranslateFrench_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuToolsTranslateFrench.Click
-        ' The address box text, not the browser's location, is placed in the translate link, which
-        ' opens through NavigateTab. Focus then returns to the page.
-        NavigateTab("http://translate.google.com/translate?u=" + Me.cmbURL.Text + "&langpair=fr|en")
+        ' The address box text, not the browser's location, is placed in the translate link,
+        ' encoded as one parameter, which opens through NavigateTab. Focus then returns to the page.
+        NavigateTab("http://translate.google.com/translate?u=" + HttpUtility.UrlEncode(Me.cmbURL.Text) + "&langpair=fr|en")
         SelectedBrowser.Focus()
     End Sub
 
     Private Sub mnuToolsTranslateGerman_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuToolsTranslateGerman.Click
-        NavigateTab("http://translate.google.com/translate?u=" + Me.cmbURL.Text + "&langpair=de|en")
+        NavigateTab("http://translate.google.com/translate?u=" + HttpUtility.UrlEncode(Me.cmbURL.Text) + "&langpair=de|en")
         SelectedBrowser.Focus()
     End Sub
 
     Private Sub mnuToolsTranslateItalian_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuToolsTranslateItalian.Click
-        NavigateTab("http://translate.google.com/translate?u=" + Me.cmbURL.Text + "&langpair=it|en")
+        NavigateTab("http://translate.google.com/translate?u=" + HttpUtility.UrlEncode(Me.cmbURL.Text) + "&langpair=it|en")
         SelectedBrowser.Focus()
     End Sub
 
     Private Sub mnuToolsTranslateJapanese_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuToolsTranslateJapanese.Click
-        NavigateTab("http://translate.google.com/translate?u=" + Me.cmbURL.Text + "&langpair=jp|en")
+        NavigateTab("http://translate.google.com/translate?u=" + HttpUtility.UrlEncode(Me.cmbURL.Text) + "&langpair=ja|en")
         SelectedBrowser.Focus()
     End Sub
 
     Private Sub mnuToolsTranslateKorean_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuToolsTranslateKorean.Click
-        NavigateTab("http://translate.google.com/translate?u=" + Me.cmbURL.Text + "&langpair=ko|en")
+        NavigateTab("http://translate.google.com/translate?u=" + HttpUtility.UrlEncode(Me.cmbURL.Text) + "&langpair=ko|en")
         SelectedBrowser.Focus()
     End Sub
 
     Private Sub mnuToolsTranslatePortuguese_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuToolsTranslatePortuguese.Click
-        NavigateTab("http://translate.google.com/translate?u=" + Me.cmbURL.Text + "&langpair=pt|en")
+        NavigateTab("http://translate.google.com/translate?u=" + HttpUtility.UrlEncode(Me.cmbURL.Text) + "&langpair=pt|en")
         SelectedBrowser.Focus()
     End Sub
 
     Private Sub mnuToolsTranslateSpanish_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuToolsTranslateSpanish.Click
-        NavigateTab("http://translate.google.com/translate?u=" + Me.cmbURL.Text + "&langpair=es|en")
+        NavigateTab("http://translate.google.com/translate?u=" + HttpUtility.UrlEncode(Me.cmbURL.Text) + "&langpair=es|en")
         SelectedBrowser.Focus()
     End Sub
 
@@ -240,7 +240,7 @@ Partial Public Class frmMain
         Dim Reader As StreamReader
         Dim items As ListBox
         Try
-            fs = New FileStream(mPath, FileMode.Open)
+            fs = New FileStream(mPath, FileMode.Open, FileAccess.Read)
             Reader = New StreamReader(fs)
             items = New ListBox
             Dim tempArray() As String
@@ -274,7 +274,8 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub tvFavorites_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tvFavorites.DoubleClick
-        If InStr(CookiesCurrentNode.Tag, "http://") <> 0 Then
+        If CookiesCurrentNode Is Nothing Then Exit Sub
+        If InStr(CookiesCurrentNode.Tag, "http://") <> 0 Or InStr(CookiesCurrentNode.Tag, "https://") <> 0 Then
             NavigateTab(CookiesCurrentNode.Tag)
         End If
     End Sub
@@ -372,7 +373,8 @@ Partial Public Class frmMain
         ofdMultimediaFile.Filter = "MPEG files (*.mpg, *.mpeg, *.mp3)|*.mp*|Windows Media Audio/Video (*.wma, *.wmv)|*.wm*|AVI videos (*.avi)|*.avi|WAV files (*.wav)|*.wav|MIDI files (*.mid, *.midi)|*.mid*|All files (*.*)|*.*"
         ofdMultimediaFile.Multiselect = False
 
-        ofdMultimediaFile.ShowDialog()
+        ' A cancelled dialog leaves the player as it was.
+        If ofdMultimediaFile.ShowDialog() <> DialogResult.OK Then Exit Sub
         Try
             wmpPlayer.URL = ofdMultimediaFile.FileName
             wmpPlayer.Ctlcontrols.play()

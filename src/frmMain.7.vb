@@ -257,11 +257,13 @@ Partial Public Class frmMain
             Try
                 NavigateTab(searchURL & inputTerm)
             Catch err As Exception
+                tcMod.ErrorLogAdd(err.ToString)
             End Try
         Else
             Try
                 NavigateTab(searchHome)
             Catch err As Exception
+                tcMod.ErrorLogAdd(err.ToString)
             End Try
         End If
     End Sub
@@ -304,6 +306,7 @@ Partial Public Class frmMain
             sender.Tag.CurrentURL = e.uRL
             sender.Tag.ProgressDone = False
         Catch err As Exception
+            tcMod.ErrorLogAdd(err.ToString)
         End Try
     End Sub
 

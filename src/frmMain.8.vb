@@ -121,10 +121,13 @@ Partial Public Class frmMain
         sender.Tag.ProgressValue = e.progress
         If BrowserTabSelected() Then
             If SelectedBrowser() Is sender Then
-                ' Maximum is set before Value because a ProgressBar throws when Value is outside
-                ' Minimum..Maximum. Setting it first lets a larger progress value fit.
-                pBar.Maximum = e.progressMax
-                pBar.Value = e.progress
+                ' A progress of -1, or one above progressMax, is skipped. Maximum is set before
+                ' Value because a ProgressBar throws when Value is outside Minimum..Maximum.
+                ' Setting it first lets a larger progress value fit.
+                If e.progress >= 0 And e.progress <= e.progressMax Then
+                    pBar.Maximum = e.progressMax
+                    pBar.Value = e.progress
+                End If
             End If
         End If
     End Sub

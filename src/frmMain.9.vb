@@ -309,10 +309,9 @@ Partial Public Class frmMain
 #Region "Command Aliases"
     Private Function IsCommandAlias(ByVal Text As String) As Boolean
         For i As Integer = 0 To CommandAliasTbl.Rows.Count - 1
-            ' This is a case-insensitive prefix match, and the first matching row wins. A base of
-            ' "g" therefore claims any text starting with "g", so row order decides which alias
-            ' runs.
-            If Text.ToLower.StartsWith(CommandAliasTbl.Rows(i)("CommandBase").ToLower) Then
+            ' The text's first word must equal the base, case-insensitively, and the first
+            ' matching row wins. A base of "g" claims "g cats" but not "google.com".
+            If Text.ToLower.Split(" ")(0) = CommandAliasTbl.Rows(i)("CommandBase").ToLower Then
                 Return True
             End If
         Next
@@ -331,7 +330,7 @@ Partial Public Class frmMain
         ' returned True, and this loop repeats that test so both pick the same row.
         Dim CommandI As Integer
         For i As Integer = 0 To CommandAliasTbl.Rows.Count - 1
-            If Command.ToLower.StartsWith(CommandAliasTbl.Rows(i)("CommandBase").ToLower) Then
+            If Base.ToLower = CommandAliasTbl.Rows(i)("CommandBase").ToLower Then
                 CommandI = i
                 Exit For
             End If
@@ -405,6 +404,7 @@ Partial Public Class frmMain
             Dim icoBytes() As Byte = ico.DownloadData("http://" & hostName & "/favicon.ico")
             Dim memoryStream As New MemoryStream(icoBytes.Length)
             memoryStream.Write(icoBytes, 0, icoBytes.Length)
+            memoryStream.Position = 0
             Dim bitmapICO As New Bitmap(memoryStream)
             ' Only images from index 72 up are compared, so lower indices are never returned as a
             ' match.
@@ -419,11 +419,8 @@ Partial Public Class frmMain
                             For y As Integer = 0 To referenceICOheight - 1
                                 Dim px1 As System.Drawing.Color = bitmapICO.GetPixel(x, y)
                                 Dim px2 As System.Drawing.Color = testICO.GetPixel(x, y)
-                                ' ToKnownColor returns 0 for colours that are not named known
-                                ' colours, so such pixel pairs compare equal.
-                                If px1.ToKnownColor.Equals(px2.ToKnownColor()) = False Then
+                                If px1.ToArgb() <> px2.ToArgb() Then
                                     goodResult = False
-                                    MsgBox(x & ", " & y & "; " & bitmapICO.GetPixel(x, y).ToString() & ", " & testICO.GetPixel(x, y).ToString())
                                     ' This leaves only the y loop, so scanning continues with the
                                     ' next column.
                                     Exit For

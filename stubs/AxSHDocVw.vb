@@ -256,10 +256,10 @@ Namespace Global.AxSHDocVw
                 browser = owner
             End Sub
 
-            Public Sub QueryStatus(ByRef pguidCmdGroup As Guid, ByVal cCmds As UInteger, ByVal prgCmds As TorbeTor.frmMain.OLECMD, ByRef pCmdText As TorbeTor.frmMain.OLECMDTEXT) Implements TorbeTor.frmMain.IOleCommandTarget.QueryStatus
+            Public Sub QueryStatus(ByRef pguidCmdGroup As Guid, ByVal cCmds As UInteger, ByVal prgCmds() As TorbeTor.frmMain.OLECMD, ByRef pCmdText As TorbeTor.frmMain.OLECMDTEXT) Implements TorbeTor.frmMain.IOleCommandTarget.QueryStatus
             End Sub
 
-            Public Sub Exec(ByRef pguidCmdGroup As Guid, ByVal nCmdId As Long, ByVal nCmdExecOpt As Long, ByRef pvaIn As Object, ByRef pvaOut As Object) Implements TorbeTor.frmMain.IOleCommandTarget.Exec
+            Public Sub Exec(ByRef pguidCmdGroup As Guid, ByVal nCmdId As UInteger, ByVal nCmdExecOpt As UInteger, ByRef pvaIn As Object, ByRef pvaOut As Object) Implements TorbeTor.frmMain.IOleCommandTarget.Exec
                 Select Case nCmdId
                     Case 1
                         Dim word As String = InputBox("Find what:", "Find")

@@ -86,19 +86,22 @@ Public Class BrowseTests
     <Fact()>
     Public Sub StatusBarShowsProgressAndTheSiteIcon()
         Using server As New PageServer()
-            Dim icon As New Drawing.Bitmap(16, 16)
-            icon.SetPixel(3, 3, Drawing.Color.Red)
-            Using stream As New MemoryStream()
-                icon.Save(stream, Drawing.Imaging.ImageFormat.Png)
-                server.Pages("/favicon.ico") = stream.ToArray()
-            End Using
             server.Add("/index.html", "<title>Served</title>")
             Dim main As frmMain = OpenMain()
-            main.cmbURL.Text = "127.0.0.1:" & server.Port & "/index.html"
-            ClickButton(main.tbAddressBar, "Go")
-            Assert.Equal(server.Url("/index.html"), main.SelectedBrowser().LocationURL)
+            Dim icon As New Drawing.Bitmap(16, 16)
+            ' A second site's icon of the same size but other pixels is added as a new one.
+            For Each colour As Drawing.Color In {Drawing.Color.Red, Drawing.Color.Blue}
+                icon.SetPixel(3, 3, colour)
+                Using stream As New MemoryStream()
+                    icon.Save(stream, Drawing.Imaging.ImageFormat.Png)
+                    server.Pages("/favicon.ico") = stream.ToArray()
+                End Using
+                main.cmbURL.Text = "127.0.0.1:" & server.Port & "/index.html"
+                ClickButton(main.tbAddressBar, "Go")
+                Assert.Equal(server.Url("/index.html"), main.SelectedBrowser().LocationURL)
+                Assert.Equal(If(colour = Drawing.Color.Red, 72, 73), main.tcMain.SelectedTab.ImageIndex)
+            Next
             Assert.Equal("No Security", main.sbSecure.ToolTipText)
-            Assert.Equal(72, main.tcMain.SelectedTab.ImageIndex)
             Assert.Equal("Done", main.sbStatus.Text)
             main.SetPBar()
             Assert.True(main.pBar.Left > main.pbDownloads.Left)

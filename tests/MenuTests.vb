@@ -112,6 +112,17 @@ Public Class MenuTests
     End Sub
 
     <Fact()>
+    Public Sub TranslateSendsTheWholeAddressAndItsLanguage()
+        Using server As New PageServer()
+            Dim main As frmMain = OpenMain()
+            main.cmbURL.Text = "http://site.example/a?x=1&y=2"
+            main.mnuToolsTranslateJapanese.PerformClick()
+            Assert.Equal("http://translate.google.com/translate?u=http%3a%2f%2fsite.example%2fa%3fx%3d1%26y%3d2&langpair=ja|en", main.SelectedBrowser().LocationURL)
+            main.Close()
+        End Using
+    End Sub
+
+    <Fact()>
     Public Sub CopyAndSelectAllActOnThePageText()
         Dim main As frmMain = OpenMain()
         main.SelectedBrowser().Navigate(PageFile("<b>copied words</b>"))

@@ -105,6 +105,8 @@ Public Class OptionsTests
     <Fact()>
     Public Sub CommandAliasesRunFromTheAddressBar()
         Dim page As String = PageFile("<title>Aliased</title>")
+        Dim server As New PageServer()
+        server.Add("/typed.html", "<title>Typed</title>")
         Dim main As frmMain = OpenMain()
         Try
             Dialogs.Answer(Sub(f)
@@ -122,12 +124,17 @@ Public Class OptionsTests
             Assert.Equal("Aliased", main.tcMain.SelectedTab.Text)
             main.cmbURL.Text = "t"
             ClickButton(main.tbAddressBar, "Go")
+            ' An address that only begins with an alias's letters is opened as it is.
+            main.cmbURL.Text = "typed.example/typed.html"
+            ClickButton(main.tbAddressBar, "Go")
+            Assert.Equal("Typed", main.tcMain.SelectedTab.Text)
             main.cmbURL.Text = "fav"
             ClickButton(main.tbAddressBar, "Go")
             Assert.True(main.pnlLeft.Visible)
             Assert.Same(main.tbpFavorites, main.tcSidebar.SelectedTab)
         Finally
             main.Close()
+            server.Dispose()
             Reset()
         End Try
     End Sub
@@ -236,6 +243,12 @@ Public Class OptionsTests
             Assert.Equal(3, main.tcMain.TabCount)
             Assert.True(main.IsBrowserMoz(main.SelectedBrowser()))
             Assert.Equal("Gecko page", main.tcMain.SelectedTab.Text)
+            ' A progress of -1 at the end of a load leaves the bar as it is.
+            Dim progress As New AxMOZILLACONTROLLib.DWebBrowserEvents2_ProgressChangeEvent()
+            progress.progress = -1
+            progress.progressMax = 100
+            Dialogs.Raise(main, "WBMoz_ProgressChange", main.SelectedBrowser(), progress)
+            Assert.Equal(100, main.pBar.Value)
         Finally
             main.Close()
             Reset()

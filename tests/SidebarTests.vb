@@ -48,6 +48,9 @@ Public Class SidebarTests
             Dialogs.Raise(main, "tvFavorites_AfterSelect", main.tvFavorites, New TreeViewEventArgs(node))
             Dialogs.Raise(main, "tvFavorites_DoubleClick", main.tvFavorites, EventArgs.Empty)
             Assert.Equal("Favorite", main.tcMain.SelectedTab.Text)
+            node.Tag = "https://secure.example/fav.html"
+            Dialogs.Raise(main, "tvFavorites_DoubleClick", main.tvFavorites, EventArgs.Empty)
+            Assert.Equal(node.Tag, main.SelectedBrowser().LocationURL)
             main.Close()
         End Using
     End Sub
@@ -116,6 +119,13 @@ Public Class SidebarTests
         main.btnMediaPlayPause.PerformClick()
         Dialogs.Raise(main, "tmrUpdate_Tick", main.tmrUpdate, EventArgs.Empty)
         Assert.False(main.mediaPlaying)
+        ' Cancelling Open File leaves the media playing.
+        main.wmpPlayer.Ctlcontrols.currentPosition = 0
+        main.btnMediaPlayPause.PerformClick()
+        Dialogs.Answer(Dialogs.Click("Cancel"))
+        main.btnMediaOpenFile.PerformClick()
+        Assert.Equal(wave, main.wmpPlayer.URL)
+        Assert.Equal(WMPLib.WMPPlayState.wmppsPlaying, main.wmpPlayer.playState)
         main.Close()
     End Sub
 
