@@ -267,6 +267,7 @@ Partial Public Class frmMain
     Friend WithEvents sbStatus As System.Windows.Forms.StatusBarPanel
 #End Region
 
+#Region "Member Variables"
     ''' <summary>
     ''' Class-level fields start at their type's default value, so this is False until something
     ''' sets it. Because it is Public, code outside this form can change it at any time.
@@ -305,4 +306,5 @@ Partial Public Class frmMain
     ''' can run with either engine has to check which of the two fields is set.
     ''' </summary>
     Public browserMoz As AxMOZILLACONTROLLib.AxMozillaBrowser
+#End Region
 End Class

@@ -1,8 +1,0 @@
-Option Strict On
-Option Explicit On 
-
-Partial Public Class frmMain
-    Inherits System.Windows.Forms.Form
-
-
-End Class
