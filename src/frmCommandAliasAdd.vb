@@ -32,40 +32,38 @@ Public Class frmCommandAliasAdd
 
                 'Populate controls with data from the desired alias
                 Dim row As DataRow = tcMod.CommandAliasTbl.Rows(editAliasID)
-                ' Columns by index: 0 command base, 1 link type, 2 target, 3 from-argument flag, 4
-                ' description.
-                Me.txtCmdBase.Text = CStr(row.Item(0))
-                Me.txtDescription.Text = CStr(row.Item(4))
-                Dim link As Object = row.Item(1)
+                Me.txtCmdBase.Text = CStr(row.Item(AliasFields.CommandBase))
+                Me.txtDescription.Text = CStr(row.Item(AliasFields.Description))
+                Dim link As Object = row.Item(AliasFields.LinkType)
                 If link = LinkType.web Then
                     'Web Link:
                     Me.rbtnWebLink.Checked = True
                     ' Links opened in a new tab are stored with the "NewTab:" prefix. It sets the
                     ' new-tab box and is removed, so the text box shows the bare address.
-                    Me.chkWebLinkOpenInNewTab.Checked = CStr(row.Item(2)).StartsWith("NewTab:")
-                    ' When the flag is set, column 2 holds no usable target, so the text box is
+                    Me.chkWebLinkOpenInNewTab.Checked = CStr(row.Item(AliasFields.Link)).StartsWith("NewTab:")
+                    ' When the flag is set, the link holds no usable target, so the text box is
                     ' left empty.
-                    If row.Item(3) = True Then
+                    If row.Item(AliasFields.LinkFromCmdArgument) = True Then
                         'From cmd argument
                         Me.chkWebLinkFromCmdArg.Checked = True
                     Else
                         Me.chkWebLinkFromCmdArg.Checked = False
-                        Me.txtWebLink.Text = CStr(row.Item(2)).Replace("NewTab:", "")
+                        Me.txtWebLink.Text = CStr(row.Item(AliasFields.Link)).Replace("NewTab:", "")
                     End If
                 ElseIf link = LinkType.system Then
                     'System Link:
                     Me.rbtnSystemLink.Checked = True
-                    If row.Item(3) = True Then
+                    If row.Item(AliasFields.LinkFromCmdArgument) = True Then
                         'From cmd argument
                         Me.chkSystemLinkFromCmdArg.Checked = True
                     Else
                         Me.chkSystemLinkFromCmdArg.Checked = False
-                        Me.txtSystemLink.Text = CStr(row.Item(2))
+                        Me.txtSystemLink.Text = CStr(row.Item(AliasFields.Link))
                     End If
                 ElseIf link = LinkType.browser Then
                     'Browser Link:
                     Me.rbtnBrowserLink.Checked = True
-                    Dim value As Object = row.Item(2)
+                    Dim value As Object = row.Item(AliasFields.Link)
                     'Set lbBrowserLink selection to correct item
                     If value = "Media" Then
                         Me.lbBrowserLink.SelectedItem = "Media Player"
@@ -80,7 +78,7 @@ Public Class frmCommandAliasAdd
                     Else
                         ' Item texts with no special keyword are stored exactly as displayed, so
                         ' the stored value selects the matching list item directly.
-                        Me.lbBrowserLink.SelectedItem = row.Item(2)
+                        Me.lbBrowserLink.SelectedItem = row.Item(AliasFields.Link)
                     End If
                 End If
                 row = Nothing
@@ -180,8 +178,7 @@ Public Class frmCommandAliasAdd
                     Select Case formAction
                         Case actionType.Add
                             ' CommandAlias takes its arguments in the order command base, link
-                            ' type, from-argument flag, target, description. Load reads these back
-                            ' as row items 0, 1, 3, 2 and 4.
+                            ' type, from-argument flag, target, description.
                             tcMod.CommandAliasTbl.Rows.Add(tcMod.CommandAlias(txtCmdBase.Text, _
                                                                               tcMod.LinkType.web, _
                                                                               True, _

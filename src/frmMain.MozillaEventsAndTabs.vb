@@ -142,14 +142,13 @@ Partial Public Class frmMain
     End Sub
     Private Sub WBMoz_CommandStateChange(ByVal sender As Object, ByVal e As AxMOZILLACONTROLLib.DWebBrowserEvents2_CommandStateChangeEvent)
         Try
-            ' Command IDs follow the browser events: 2 for back, 1 for forward, -1 for the done
-            ' state. Any error here is swallowed.
+            ' Command IDs follow the browser events. Any error here is swallowed.
             Select Case e.command
-                Case 2 'Can Back
+                Case SHDocVw.CommandStateChangeConstants.CSC_NAVIGATEBACK 'Can Back
                     sender.Tag.CanBack = e.enable
-                Case 1 'Can Forward
+                Case SHDocVw.CommandStateChangeConstants.CSC_NAVIGATEFORWARD 'Can Forward
                     sender.Tag.CanForward = e.enable
-                Case -1 'Done
+                Case SHDocVw.CommandStateChangeConstants.CSC_UPDATECOMMANDS 'Done
                     sender.Tag.ProgressDone = e.enable
             End Select
             UpdateBrowserUIStatus()

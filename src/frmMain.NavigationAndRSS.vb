@@ -20,8 +20,8 @@ Partial Public Class frmMain
         Dim fsave As New SaveFileDialog()
         fsave.Title = "Save Tab URL..."
         fsave.Filter = "TC Links File (*.tln)|*.tln|Text file (*.txt)|*.txt"
-        ' 1 is DialogResult.OK, so cancelling writes no file.
-        If fsave.ShowDialog() = 1 Then
+        ' Cancelling writes no file.
+        If fsave.ShowDialog() = DialogResult.OK Then
             Dim fio As New StreamWriter(fsave.FileName)
 
             ' The file starts with this header line, then one URL per browser tab. Tabs of other
@@ -337,32 +337,31 @@ Partial Public Class frmMain
         Next
 
         With CommandAliasTbl.Rows(CommandI)
-            ' Item(1) is the link type and Item(2) the stored target. Item(3) True means the typed
-            ' options replace the target.
-            Select Case .Item(1)
+            ' LinkFromCmdArgument True means the typed options replace the stored link.
+            Select Case .Item(AliasFields.LinkType)
                 Case LinkType.web
-                    If .Item(3) = True Then
+                    If .Item(AliasFields.LinkFromCmdArgument) = True Then
                         Link = Options
                     Else
-                        Link = .Item(2).Replace("NewTab:", "")
+                        Link = .Item(AliasFields.Link).Replace("NewTab:", "")
                     End If
-                    If .Item(2).StartsWith("NewTab") Then
+                    If .Item(AliasFields.Link).StartsWith("NewTab") Then
                         NavigateNewTab(Link)
                     Else
                         NavigateTab(Link)
                     End If
                 Case LinkType.system
-                    If .Item(3) = True Then
+                    If .Item(AliasFields.LinkFromCmdArgument) = True Then
                         Link = Options
                     Else
-                        Link = .Item(2)
+                        Link = .Item(AliasFields.Link)
                     End If
                     RunSystemLink(Link)
                 Case LinkType.browser
                     ' Browser aliases reuse the toolbar handler with a fake button whose Tag
                     ' carries the stored action name.
                     Dim TB As New ToolBarButton()
-                    TB.Tag = CommandAliasTbl.Rows(CommandI).Item(2)
+                    TB.Tag = CommandAliasTbl.Rows(CommandI).Item(AliasFields.Link)
                     Dim TBC As New System.Windows.Forms.ToolBarButtonClickEventArgs(TB)
                     tbMain_ButtonClick(Me, TBC)
             End Select

@@ -403,9 +403,9 @@ Partial Public Class frmMain
             ' user and logged. Both branches send the same command.
             Aqui = SelectedBrowser.Document
             If IsBrowserIE(SelectedBrowser) Then
-                Aqui.Exec(cmdGUID, 2, 0, Nothing, Nothing)
+                Aqui.Exec(cmdGUID, MiscCommandTarget.ViewSource, SHDocVw.OLECMDEXECOPT.OLECMDEXECOPT_DODEFAULT, Nothing, Nothing)
             Else
-                Aqui.Exec(cmdGUID, 2, 0, Nothing, Nothing)
+                Aqui.Exec(cmdGUID, MiscCommandTarget.ViewSource, SHDocVw.OLECMDEXECOPT.OLECMDEXECOPT_DODEFAULT, Nothing, Nothing)
             End If
         Catch ex As Exception
             MsgBox(ex.Message.ToString, MsgBoxStyle.OkOnly + MsgBoxStyle.Information, "TorbeTor Browser")
@@ -421,9 +421,9 @@ Partial Public Class frmMain
         Try
             Aqui = SelectedBrowser.Document
             If IsBrowserIE(SelectedBrowser) Then
-                Aqui.Exec(cmdGUID, 1, 0, Nothing, Nothing)
+                Aqui.Exec(cmdGUID, MiscCommandTarget.Find, SHDocVw.OLECMDEXECOPT.OLECMDEXECOPT_DODEFAULT, Nothing, Nothing)
             Else
-                Aqui.Exec(cmdGUID, 1, 0, Nothing, Nothing)
+                Aqui.Exec(cmdGUID, MiscCommandTarget.Find, SHDocVw.OLECMDEXECOPT.OLECMDEXECOPT_DODEFAULT, Nothing, Nothing)
             End If
         Catch ex As Exception
             MsgBox(ex.Message.ToString, MsgBoxStyle.OkOnly + MsgBoxStyle.Information, "TorbeTor Browser")
@@ -439,7 +439,7 @@ Partial Public Class frmMain
         Try
             ' Uses WB and skips the tab check, unlike ViewSource and Find.
             Aqui = WB.Document
-            Aqui.Exec(cmdGUID, 3, 0, Nothing, Nothing)
+            Aqui.Exec(cmdGUID, MiscCommandTarget.Options, SHDocVw.OLECMDEXECOPT.OLECMDEXECOPT_DODEFAULT, Nothing, Nothing)
         Catch ex As Exception
             MsgBox(ex.Message.ToString, MsgBoxStyle.OkOnly + MsgBoxStyle.Information, "TorbeTor Browser")
             ErrorLogAdd(ex.ToString)

@@ -144,12 +144,11 @@ Public Class frmOptions
 
         For intBtnCounter = 0 To clbToolbarButtons.Items.Count - 1
             If clbToolbarButtons.GetItemCheckState(intBtnCounter) = System.Windows.Forms.CheckState.Checked Then
-                ' Column 6 must be the column that ButtonFields.Show names, because RefreshBtnList
-                ' reads the check state from there. List item i stands for table row i, which
-                ' holds only while the list is filled in row order.
-                tcMod.ToolbarButtonTbl.Rows(intBtnCounter)(6) = True
+                ' List item i stands for table row i, which holds only while the list is filled in
+                ' row order.
+                tcMod.ToolbarButtonTbl.Rows(intBtnCounter)(tcMod.ButtonFields.Show) = True
             Else
-                tcMod.ToolbarButtonTbl.Rows(intBtnCounter)(6) = False
+                tcMod.ToolbarButtonTbl.Rows(intBtnCounter)(tcMod.ButtonFields.Show) = False
             End If
         Next
 
@@ -173,8 +172,7 @@ Public Class frmOptions
     Private Sub btnToolbarBtnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnToolbarBtnDelete.Click
         Try
             If clbToolbarButtons.SelectedIndices.Count > 0 Then
-                ' 32 + 4 shows a question icon with Yes and No buttons.
-                If MsgBox("Are you sure to want to the delete the " & clbToolbarButtons.SelectedItem & " button?", 32 + 4, "Delete " & clbToolbarButtons.SelectedItem & " button?") = MsgBoxResult.Yes Then
+                If MsgBox("Are you sure to want to the delete the " & clbToolbarButtons.SelectedItem & " button?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Delete " & clbToolbarButtons.SelectedItem & " button?") = MsgBoxResult.Yes Then
                     ' This deletes from the shared table at once, so Cancel does not bring the
                     ' button back.
                     tcMod.ToolbarButtonTbl.Rows(clbToolbarButtons.SelectedIndex).Delete()
@@ -247,7 +245,7 @@ Public Class frmOptions
         Dim intCounter As Integer
 
         If lbPBAllowedSites.Items.Count > 0 Then
-            If MsgBox("Are you sure you wish to delete all " & lbPBAllowedSites.Items.Count & " sites in the popup-allowed list?", 36, "Popup Blocker") = MsgBoxResult.Yes Then
+            If MsgBox("Are you sure you wish to delete all " & lbPBAllowedSites.Items.Count & " sites in the popup-allowed list?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Popup Blocker") = MsgBoxResult.Yes Then
                 lbPBAllowedSites.BeginUpdate()
                 For intCounter = lbPBAllowedSites.Items.Count - 1 To 0 Step -1
                     lbPBAllowedSites.Items.RemoveAt(intCounter)
@@ -329,7 +327,7 @@ Public Class frmOptions
             objGecko.GoHome()
             objGecko.Dispose()
         Catch ex As Exception
-            MsgBox("The Mozilla Gecko control does not seem to be installed.  Please download it from http://downloads.example/mozilla/MozillaControl1712.exe.", 64, "Mozilla Engine")
+            MsgBox("The Mozilla Gecko control does not seem to be installed.  Please download it from http://downloads.example/mozilla/MozillaControl1712.exe.", MsgBoxStyle.Information, "Mozilla Engine")
             rbtnIE.Checked = True
         End Try
 

@@ -363,7 +363,7 @@ Partial Public Class frmSystemTools
                 Next
                 MessageBox.Show("All cookies succesfully deleted", "TorbeTor Cookie Killer", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Catch ex As Exception
-                MsgBox(ex.Message.ToString, 48, "TorbeTor")
+                MsgBox(ex.Message.ToString, MsgBoxStyle.Exclamation, "TorbeTor")
             End Try
         End If
 

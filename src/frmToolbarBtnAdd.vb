@@ -61,34 +61,33 @@ Public Class frmToolbarBtnAdd
                 Me.Text = "TorbeTor - Edit Toolbar Button"
                 btnAddButton.Text = "Save"
 
-                ' Columns are 0 text, 1 list label, 2 icon index, 3 tooltip, 4 link type and 5
-                ' link target. The icon index must be below ilImages.Images.Count.
+                ' The icon index must be below ilImages.Images.Count.
                 Dim btnLine As DataRow = ToolbarButtonTbl.Rows(editButtonID)
 
-                txtBtnText.Text = CStr(btnLine.Item(0))
-                txtTooltipText.Text = CStr(btnLine.Item(3))
-                txtDescription.Text = CStr(btnLine.Item(1))
-                lvIcons.Items(CInt(btnLine.Item(2))).Selected = True
-                lvIcons.Items(CInt(btnLine.Item(2))).Focused = True
+                txtBtnText.Text = CStr(btnLine.Item(ButtonFields.Text))
+                txtTooltipText.Text = CStr(btnLine.Item(ButtonFields.TooltipText))
+                txtDescription.Text = CStr(btnLine.Item(ButtonFields.Description))
+                lvIcons.Items(CInt(btnLine.Item(ButtonFields.Icon))).Selected = True
+                lvIcons.Items(CInt(btnLine.Item(ButtonFields.Icon))).Focused = True
 
-                Select Case btnLine.Item(4) 'Link Type
+                Select Case btnLine.Item(ButtonFields.LinkType) 'Link Type
                     Case LinkType.web
                         rbtnWebLink.Checked = True
 
                         ' Web links opened in a new tab are stored with the "NewTab:" prefix added
                         ' at save time. It is removed here so the text box shows the bare address.
-                        If btnLine.Item(5).StartsWith("NewTab") Then
+                        If btnLine.Item(ButtonFields.Link).StartsWith("NewTab") Then
                             chkWebLinkOpenInNewTab.Checked = True
-                            txtWebLink.Text = btnLine.Item(5).Replace("NewTab:", "")
+                            txtWebLink.Text = btnLine.Item(ButtonFields.Link).Replace("NewTab:", "")
 
                         Else
                             chkWebLinkOpenInNewTab.Checked = False
-                            txtWebLink.Text = CStr(btnLine.Item(5))
+                            txtWebLink.Text = CStr(btnLine.Item(ButtonFields.Link))
                         End If
 
                     Case LinkType.system
                         rbtnSystemLink.Checked = True
-                        txtSystemLink.Text = CStr(btnLine.Item(5))
+                        txtSystemLink.Text = CStr(btnLine.Item(ButtonFields.Link))
 
                     Case LinkType.browser
                         rbtnBrowserLink.Checked = True
@@ -96,7 +95,7 @@ Public Class frmToolbarBtnAdd
                         ' Stored keys map back to list entries here. This must stay in step with
                         ' the mapping in btnAddButton_Click. Keys with no case are the list text
                         ' itself, e.g. "Search" or "Settings".
-                        Select Case btnLine.Item(5)
+                        Select Case btnLine.Item(ButtonFields.Link)
                             Case "Favs"
                                 lbBrowserLink.SelectedItem = "Favorites"
                             Case "Media"
@@ -110,7 +109,7 @@ Public Class frmToolbarBtnAdd
                             Case "Tools"
                                 lbBrowserLink.SelectedItem = "System Tools"
                             Case Else
-                                lbBrowserLink.SelectedItem = btnLine.Item(5)
+                                lbBrowserLink.SelectedItem = btnLine.Item(ButtonFields.Link)
 
                         End Select
 

@@ -175,26 +175,26 @@ Module tcMod
     Public Function SearchBtn(ByVal Show As Boolean) As DataRow
         Dim btn As DataRow = ToolbarButtonTbl.NewRow
         With btn
-            .Item(0) = "Search"
-            .Item(1) = "Search"
-            .Item(2) = 45
-            .Item(3) = "Search"
-            .Item(4) = LinkType.browser
-            .Item(5) = "Search"
-            .Item(6) = Show
+            .Item(ButtonFields.Text) = "Search"
+            .Item(ButtonFields.Description) = "Search"
+            .Item(ButtonFields.Icon) = 45
+            .Item(ButtonFields.TooltipText) = "Search"
+            .Item(ButtonFields.LinkType) = LinkType.browser
+            .Item(ButtonFields.Link) = "Search"
+            .Item(ButtonFields.Show) = Show
             Return btn
         End With
     End Function
     Public Function FavoritesBtn(ByVal Show As Boolean) As DataRow
         Dim btn As DataRow = ToolbarButtonTbl.NewRow
         With btn
-            .Item(0) = "Favorites"
-            .Item(1) = "Favorites"
-            .Item(2) = 37
-            .Item(3) = "Favorites folder"
-            .Item(4) = LinkType.browser
-            .Item(5) = "Favs"
-            .Item(6) = Show
+            .Item(ButtonFields.Text) = "Favorites"
+            .Item(ButtonFields.Description) = "Favorites"
+            .Item(ButtonFields.Icon) = 37
+            .Item(ButtonFields.TooltipText) = "Favorites folder"
+            .Item(ButtonFields.LinkType) = LinkType.browser
+            .Item(ButtonFields.Link) = "Favs"
+            .Item(ButtonFields.Show) = Show
 
             Return btn
         End With
@@ -202,91 +202,91 @@ Module tcMod
     Public Function HistoryBtn(ByVal Show As Boolean) As DataRow
         Dim btn As DataRow = ToolbarButtonTbl.NewRow
         With btn
-            .Item(0) = "History"
-            .Item(1) = "History"
-            .Item(2) = 44
-            .Item(3) = "View history folder"
-            .Item(4) = LinkType.browser
-            .Item(5) = "History"
-            .Item(6) = Show
+            .Item(ButtonFields.Text) = "History"
+            .Item(ButtonFields.Description) = "History"
+            .Item(ButtonFields.Icon) = 44
+            .Item(ButtonFields.TooltipText) = "View history folder"
+            .Item(ButtonFields.LinkType) = LinkType.browser
+            .Item(ButtonFields.Link) = "History"
+            .Item(ButtonFields.Show) = Show
             Return btn
         End With
     End Function
     Public Function MediaPlayerBtn(ByVal Show As Boolean) As DataRow
         Dim btn As DataRow = ToolbarButtonTbl.NewRow
         With btn
-            .Item(0) = "Media"
-            .Item(1) = "Media Player"
-            .Item(2) = 49
-            .Item(3) = "Media Player"
-            .Item(4) = LinkType.browser
-            .Item(5) = "Media"
-            .Item(6) = Show
+            .Item(ButtonFields.Text) = "Media"
+            .Item(ButtonFields.Description) = "Media Player"
+            .Item(ButtonFields.Icon) = 49
+            .Item(ButtonFields.TooltipText) = "Media Player"
+            .Item(ButtonFields.LinkType) = LinkType.browser
+            .Item(ButtonFields.Link) = "Media"
+            .Item(ButtonFields.Show) = Show
             Return btn
         End With
     End Function
     Public Function NewsBtn(ByVal Show As Boolean) As DataRow
         Dim btn As DataRow = ToolbarButtonTbl.NewRow
         With btn
-            .Item(0) = "News"
-            .Item(1) = "News (RSS Feed)"
-            .Item(2) = 69
-            .Item(3) = "News (RSS Feed)"
-            .Item(4) = LinkType.browser
-            .Item(5) = "News"
-            .Item(6) = Show
+            .Item(ButtonFields.Text) = "News"
+            .Item(ButtonFields.Description) = "News (RSS Feed)"
+            .Item(ButtonFields.Icon) = 69
+            .Item(ButtonFields.TooltipText) = "News (RSS Feed)"
+            .Item(ButtonFields.LinkType) = LinkType.browser
+            .Item(ButtonFields.Link) = "News"
+            .Item(ButtonFields.Show) = Show
             Return btn
         End With
     End Function
     Public Function IMBtn(ByVal Show As Boolean) As DataRow
         Dim btn As DataRow = ToolbarButtonTbl.NewRow
         With btn
-            .Item(0) = "IM"
-            .Item(1) = "Instant Messaging"
-            .Item(2) = 35
-            .Item(3) = "Instant Messaging"
-            .Item(4) = LinkType.browser
-            .Item(5) = "IM"
-            .Item(6) = Show
+            .Item(ButtonFields.Text) = "IM"
+            .Item(ButtonFields.Description) = "Instant Messaging"
+            .Item(ButtonFields.Icon) = 35
+            .Item(ButtonFields.TooltipText) = "Instant Messaging"
+            .Item(ButtonFields.LinkType) = LinkType.browser
+            .Item(ButtonFields.Link) = "IM"
+            .Item(ButtonFields.Show) = Show
             Return btn
         End With
     End Function
     Public Function SettingsBtn(ByVal Show As Boolean) As DataRow
         Dim btn As DataRow = ToolbarButtonTbl.NewRow
         With btn
-            .Item(0) = "Settings"
-            .Item(1) = "Settings"
-            .Item(2) = 62
-            .Item(3) = "View Browser Options"
-            .Item(4) = LinkType.browser
-            .Item(5) = "Settings"
-            .Item(6) = Show
+            .Item(ButtonFields.Text) = "Settings"
+            .Item(ButtonFields.Description) = "Settings"
+            .Item(ButtonFields.Icon) = 62
+            .Item(ButtonFields.TooltipText) = "View Browser Options"
+            .Item(ButtonFields.LinkType) = LinkType.browser
+            .Item(ButtonFields.Link) = "Settings"
+            .Item(ButtonFields.Show) = Show
             Return btn
         End With
     End Function
     Public Function ToolsBtn(ByVal Show As Boolean) As DataRow
         Dim btn As DataRow = ToolbarButtonTbl.NewRow
         With btn
-            .Item(0) = "Tools"
-            .Item(1) = "System Tools"
-            .Item(2) = 71
-            .Item(3) = "Open System Tools"
-            .Item(4) = LinkType.browser
-            .Item(5) = "Tools"
-            .Item(6) = Show
+            .Item(ButtonFields.Text) = "Tools"
+            .Item(ButtonFields.Description) = "System Tools"
+            .Item(ButtonFields.Icon) = 71
+            .Item(ButtonFields.TooltipText) = "Open System Tools"
+            .Item(ButtonFields.LinkType) = LinkType.browser
+            .Item(ButtonFields.Link) = "Tools"
+            .Item(ButtonFields.Show) = Show
             Return btn
         End With
     End Function
     Public Function HTMLEditorBtn(ByVal Show As Boolean) As DataRow
         Dim btn As DataRow = ToolbarButtonTbl.NewRow
         With btn
-            .Item(0) = "HTML Editor"
-            .Item(1) = "HTML Editor"
-            .Item(2) = 68
-            .Item(3) = "Open HTML Editor"
-            .Item(4) = LinkType.browser
-            .Item(5) = "HTMLEditor"
-            .Item(6) = Show
+            .Item(ButtonFields.Text) = "HTML Editor"
+            .Item(ButtonFields.Description) = "HTML Editor"
+            .Item(ButtonFields.Icon) = 68
+            .Item(ButtonFields.TooltipText) = "Open HTML Editor"
+            .Item(ButtonFields.LinkType) = LinkType.browser
+            .Item(ButtonFields.Link) = "HTMLEditor"
+            .Item(ButtonFields.Show) = Show
             Return btn
         End With
     End Function
@@ -294,13 +294,13 @@ Module tcMod
         Dim btn As DataRow = ToolbarButtonTbl.NewRow
         With btn
             Try
-                .Item(0) = Title
-                .Item(1) = Description
-                .Item(2) = Icon
-                .Item(3) = TooltipText
-                .Item(4) = LinkType
-                .Item(5) = Link
-                .Item(6) = Show
+                .Item(ButtonFields.Text) = Title
+                .Item(ButtonFields.Description) = Description
+                .Item(ButtonFields.Icon) = Icon
+                .Item(ButtonFields.TooltipText) = TooltipText
+                .Item(ButtonFields.LinkType) = LinkType
+                .Item(ButtonFields.Link) = Link
+                .Item(ButtonFields.Show) = Show
                 Return btn
             Catch ex As Exception
             End Try
@@ -311,11 +311,11 @@ Module tcMod
         Dim aliasRow As DataRow = CommandAliasTbl.NewRow
         With aliasRow
             Try
-                .Item(0) = CommandBase
-                .Item(1) = LinkType
-                .Item(2) = Link
-                .Item(3) = LinkFromCmdArgument
-                .Item(4) = Description
+                .Item(AliasFields.CommandBase) = CommandBase
+                .Item(AliasFields.LinkType) = LinkType
+                .Item(AliasFields.Link) = Link
+                .Item(AliasFields.LinkFromCmdArgument) = LinkFromCmdArgument
+                .Item(AliasFields.Description) = Description
 
                 Return aliasRow
             Catch ex As Exception
