@@ -31,7 +31,7 @@ Partial Public Class frmMain
         UpdateFormTitle()
 
 
-        If TcMod.EnableWebsiteIcons = True Then
+        If tcMod.EnableWebsiteIcons = True Then
             iIcon = GetWebsiteIcon(sender.LocationURL)
             ' GetWebsiteIcon returns -1 when no icon is found, and the tab then falls back to
             ' fixed image index 66.

@@ -270,13 +270,13 @@ Partial Public Class frmMain
     End Function
 
     Private Sub tvFavorites_AfterSelect(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles tvFavorites.AfterSelect
-        CookiesCurrentNode = e.Node
+        FavoritesCurrentNode = e.Node
     End Sub
 
     Private Sub tvFavorites_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tvFavorites.DoubleClick
-        If CookiesCurrentNode Is Nothing Then Exit Sub
-        If InStr(CookiesCurrentNode.Tag, "http://") <> 0 Or InStr(CookiesCurrentNode.Tag, "https://") <> 0 Then
-            NavigateTab(CookiesCurrentNode.Tag)
+        If FavoritesCurrentNode Is Nothing Then Exit Sub
+        If InStr(FavoritesCurrentNode.Tag, "http://") <> 0 Or InStr(FavoritesCurrentNode.Tag, "https://") <> 0 Then
+            NavigateTab(FavoritesCurrentNode.Tag)
         End If
     End Sub
 
@@ -396,16 +396,16 @@ Partial Public Class frmMain
 
 #Region "View Source"
     Public Sub ViewSource()
-        Dim Aqui As frmMain.IOleCommandTarget
+        Dim commandTarget As frmMain.IOleCommandTarget
         If Not BrowserTabSelected() Then Exit Sub
         Try
             ' The document is cast to IOleCommandTarget; a failed cast or Exec is shown to the
             ' user and logged. Both branches send the same command.
-            Aqui = SelectedBrowser.Document
+            commandTarget = SelectedBrowser.Document
             If IsBrowserIE(SelectedBrowser) Then
-                Aqui.Exec(cmdGUID, MiscCommandTarget.ViewSource, SHDocVw.OLECMDEXECOPT.OLECMDEXECOPT_DODEFAULT, Nothing, Nothing)
+                commandTarget.Exec(cmdGUID, MiscCommandTarget.ViewSource, SHDocVw.OLECMDEXECOPT.OLECMDEXECOPT_DODEFAULT, Nothing, Nothing)
             Else
-                Aqui.Exec(cmdGUID, MiscCommandTarget.ViewSource, SHDocVw.OLECMDEXECOPT.OLECMDEXECOPT_DODEFAULT, Nothing, Nothing)
+                commandTarget.Exec(cmdGUID, MiscCommandTarget.ViewSource, SHDocVw.OLECMDEXECOPT.OLECMDEXECOPT_DODEFAULT, Nothing, Nothing)
             End If
         Catch ex As Exception
             MsgBox(ex.Message.ToString, MsgBoxStyle.OkOnly + MsgBoxStyle.Information, "TorbeTor Browser")
@@ -416,14 +416,14 @@ Partial Public Class frmMain
 
 #Region "Find"
     Public Sub Find()
-        Dim Aqui As frmMain.IOleCommandTarget
+        Dim commandTarget As frmMain.IOleCommandTarget
         If Not BrowserTabSelected() Then Exit Sub
         Try
-            Aqui = SelectedBrowser.Document
+            commandTarget = SelectedBrowser.Document
             If IsBrowserIE(SelectedBrowser) Then
-                Aqui.Exec(cmdGUID, MiscCommandTarget.Find, SHDocVw.OLECMDEXECOPT.OLECMDEXECOPT_DODEFAULT, Nothing, Nothing)
+                commandTarget.Exec(cmdGUID, MiscCommandTarget.Find, SHDocVw.OLECMDEXECOPT.OLECMDEXECOPT_DODEFAULT, Nothing, Nothing)
             Else
-                Aqui.Exec(cmdGUID, MiscCommandTarget.Find, SHDocVw.OLECMDEXECOPT.OLECMDEXECOPT_DODEFAULT, Nothing, Nothing)
+                commandTarget.Exec(cmdGUID, MiscCommandTarget.Find, SHDocVw.OLECMDEXECOPT.OLECMDEXECOPT_DODEFAULT, Nothing, Nothing)
             End If
         Catch ex As Exception
             MsgBox(ex.Message.ToString, MsgBoxStyle.OkOnly + MsgBoxStyle.Information, "TorbeTor Browser")
@@ -435,11 +435,11 @@ Partial Public Class frmMain
 #Region "Internet Options dialog"
 
     Public Sub InternetOptions()
-        Dim Aqui As frmMain.IOleCommandTarget
+        Dim commandTarget As frmMain.IOleCommandTarget
         Try
             ' Uses WB and skips the tab check, unlike ViewSource and Find.
-            Aqui = WB.Document
-            Aqui.Exec(cmdGUID, MiscCommandTarget.Options, SHDocVw.OLECMDEXECOPT.OLECMDEXECOPT_DODEFAULT, Nothing, Nothing)
+            commandTarget = WB.Document
+            commandTarget.Exec(cmdGUID, MiscCommandTarget.Options, SHDocVw.OLECMDEXECOPT.OLECMDEXECOPT_DODEFAULT, Nothing, Nothing)
         Catch ex As Exception
             MsgBox(ex.Message.ToString, MsgBoxStyle.OkOnly + MsgBoxStyle.Information, "TorbeTor Browser")
             ErrorLogAdd(ex.ToString)

@@ -282,7 +282,7 @@ Partial Public Class frmMain
     ''' This holds a reference to a node in a tree, not a copy, and it starts as Nothing. Once that
     ''' node is removed from its tree, its TreeView property returns Nothing.
     ''' </summary>
-    Dim CookiesCurrentNode As System.Windows.Forms.TreeNode
+    Dim FavoritesCurrentNode As System.Windows.Forms.TreeNode
     ''' <summary>
     ''' This stays Guid.Empty until assigned, so a comparison against a real GUID fails before then.
     ''' </summary>

@@ -125,7 +125,7 @@ Public Class frmOptions
 
     End Sub
 
-#Region "Toobar Buttons Tab"
+#Region "Toolbar Buttons Tab"
 
     Public Sub RefreshBtnList()
         Dim intBtnCounter As Integer

@@ -1,6 +1,6 @@
 Option Compare Text
 
-Imports System.io
+Imports System.IO
 Imports Microsoft.Win32
 Imports System.Environment
 
@@ -51,7 +51,7 @@ Partial Public Class frmSystemTools
             ' (Nothing) ends the refresh in the outer Catch, which shows nothing and leaves lbProgs
             ' empty.
             LocalMachine = Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run")
-            CurrentUser = registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run")
+            CurrentUser = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run")
 
             NumKeysLocal = LocalMachine.ValueCount
             NumKeysCurrentUser = CurrentUser.ValueCount
@@ -183,9 +183,9 @@ Partial Public Class frmSystemTools
         ' DeleteValue lands in the Catch below, as does a refused opening of the all-users key.
         Try
             If lblSPKey.Text.IndexOf("LOCAL_MACHINE", StringComparison.OrdinalIgnoreCase) > 0 Then
-                regkey = registry.LocalMachine.OpenSubKey(remvalue, True)
+                regkey = Registry.LocalMachine.OpenSubKey(remvalue, True)
             ElseIf lblSPKey.Text.IndexOf("CURRENT_USER", StringComparison.OrdinalIgnoreCase) > 0 Then
-                regkey = registry.CurrentUser.OpenSubKey(remvalue, True)
+                regkey = Registry.CurrentUser.OpenSubKey(remvalue, True)
             End If
 
             regkey.DeleteValue(CType(lbProgs.SelectedItem, String))

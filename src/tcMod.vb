@@ -86,11 +86,11 @@ Module tcMod
         If IO.File.Exists(Application.StartupPath & "\settings.tco") Then
             Dim filSettings As New System.IO.FileStream(Application.StartupPath & "\settings.tco", IO.FileMode.Open)
             If filSettings.Length > 0 Then
-                Dim frmReader As New Runtime.Serialization.Formatters.Binary.BinaryFormatter
+                Dim formatter As New Runtime.Serialization.Formatters.Binary.BinaryFormatter
                 ' A file that cannot be read back leaves the array empty, so the defaults are used.
                 Dim SettingsArray() As Object = {}
                 Try
-                    SettingsArray = CType(frmReader.Deserialize(filSettings), Object())
+                    SettingsArray = CType(formatter.Deserialize(filSettings), Object())
                 Catch ex As Exception
                 End Try
                 If SettingsArray.Length > 13 Then
@@ -342,8 +342,8 @@ Module tcMod
         SettingsArray(13) = EnableWebsiteIcons
 
         Dim filSettings As New System.IO.FileStream(Application.StartupPath & "\settings.tco", IO.FileMode.Create)
-        Dim frmReader As New Runtime.Serialization.Formatters.Binary.BinaryFormatter
-        frmReader.Serialize(filSettings, SettingsArray)
+        Dim formatter As New Runtime.Serialization.Formatters.Binary.BinaryFormatter
+        formatter.Serialize(filSettings, SettingsArray)
         filSettings.Close()
     End Sub
 
@@ -459,11 +459,11 @@ Module tcMod
         Public Sub Pause()
             paused = True
         End Sub
-        Public Sub Download(ByVal url As String, ByVal FileName As String, ByVal Append As Boolean, Optional ByVal Asyncrhonous As Boolean = True)
+        Public Sub Download(ByVal url As String, ByVal FileName As String, ByVal Append As Boolean, Optional ByVal Asynchronous As Boolean = True)
             Me.url = url
             Me.fileName = FileName
             Me.append = Append
-            If Asyncrhonous Then
+            If Asynchronous Then
                 thread = New Thread(AddressOf Me._Download)
                 thread.Start()
             Else
