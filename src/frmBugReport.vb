@@ -63,7 +63,7 @@ Public Class frmBugReport
                     If _frmMain.tcMain.TabCount > 0 Then
                         ' Indexes are tab positions. Only tabs that IsBrowserTab accepts add a
                         ' URL.
-                        For TcInt = 0 To CInt(_frmMain.tcMain.TabCount - 1)
+                        For TcInt = 0 To _frmMain.tcMain.TabCount - 1
                             If _frmMain.IsBrowserTab(TcInt) = True Then
                                 bugVar = bugVar & _frmMain.OpenedBrowser(TcInt).LocationURL & vbNewLine
                             End If

@@ -411,11 +411,9 @@ Partial Public Class frmMain
                 For i As Integer = 72 To ilImages.Images.Count - 1
                     Dim testICO As Bitmap = ilImages.Images(i)
                     If bitmapICO.Width = testICO.Width And bitmapICO.Height = testICO.Height Then
-                        Dim referenceICOwidth As Integer = bitmapICO.Width
-                        Dim referenceICOheight As Integer = bitmapICO.Height
                         Dim goodResult As Boolean = True
-                        For x As Integer = 0 To referenceICOwidth - 1
-                            For y As Integer = 0 To referenceICOheight - 1
+                        For x As Integer = 0 To bitmapICO.Width - 1
+                            For y As Integer = 0 To bitmapICO.Height - 1
                                 Dim px1 As System.Drawing.Color = bitmapICO.GetPixel(x, y)
                                 Dim px2 As System.Drawing.Color = testICO.GetPixel(x, y)
                                 If px1.ToArgb() <> px2.ToArgb() Then

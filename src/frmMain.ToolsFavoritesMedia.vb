@@ -46,7 +46,7 @@ Partial Public Class frmMain
             ' raised.
             sh.AddDesktopComponent(SelectedBrowser.LocationURL, "website")
         Catch ex As Exception
-            MsgBox(ex.Message.ToString)
+            MsgBox(ex.Message)
         End Try
         sh = Nothing
     End Sub
@@ -304,7 +304,7 @@ Partial Public Class frmMain
                     ' so the new entry shows.
                     sh.AddFavorite(WB.LocationURL, WB.LocationName)
                 Catch ex As Exception
-                    MsgBox(ex.Message.ToString)
+                    MsgBox(ex.Message)
                 End Try
                 sh = Nothing
                 Call LoadFavorites()
@@ -314,7 +314,7 @@ Partial Public Class frmMain
                 Try
                     sh.ShowBrowserUI("OrganizeFavorites", Nothing)
                 Catch ex As Exception
-                    MsgBox(ex.Message.ToString)
+                    MsgBox(ex.Message)
                 End Try
                 sh = Nothing
                 ' Reloaded after the organize dialog closes so that moves and deletes made there
@@ -408,7 +408,7 @@ Partial Public Class frmMain
                 commandTarget.Exec(cmdGUID, MiscCommandTarget.ViewSource, SHDocVw.OLECMDEXECOPT.OLECMDEXECOPT_DODEFAULT, Nothing, Nothing)
             End If
         Catch ex As Exception
-            MsgBox(ex.Message.ToString, MsgBoxStyle.OkOnly + MsgBoxStyle.Information, "TorbeTor Browser")
+            MsgBox(ex.Message, MsgBoxStyle.OkOnly + MsgBoxStyle.Information, "TorbeTor Browser")
             ErrorLogAdd(ex.ToString)
         End Try
     End Sub
@@ -426,7 +426,7 @@ Partial Public Class frmMain
                 commandTarget.Exec(cmdGUID, MiscCommandTarget.Find, SHDocVw.OLECMDEXECOPT.OLECMDEXECOPT_DODEFAULT, Nothing, Nothing)
             End If
         Catch ex As Exception
-            MsgBox(ex.Message.ToString, MsgBoxStyle.OkOnly + MsgBoxStyle.Information, "TorbeTor Browser")
+            MsgBox(ex.Message, MsgBoxStyle.OkOnly + MsgBoxStyle.Information, "TorbeTor Browser")
             ErrorLogAdd(ex.ToString)
         End Try
     End Sub
@@ -441,7 +441,7 @@ Partial Public Class frmMain
             commandTarget = WB.Document
             commandTarget.Exec(cmdGUID, MiscCommandTarget.Options, SHDocVw.OLECMDEXECOPT.OLECMDEXECOPT_DODEFAULT, Nothing, Nothing)
         Catch ex As Exception
-            MsgBox(ex.Message.ToString, MsgBoxStyle.OkOnly + MsgBoxStyle.Information, "TorbeTor Browser")
+            MsgBox(ex.Message, MsgBoxStyle.OkOnly + MsgBoxStyle.Information, "TorbeTor Browser")
             ErrorLogAdd(ex.ToString)
         End Try
     End Sub

@@ -316,7 +316,7 @@ Partial Public Class frmSystemTools
             If Not (CookiesCurrentNode.Tag Is Nothing) Then Process.Start(CookiesCurrentNode.Tag)
 
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString, "TorbeTor", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(ex.Message, "TorbeTor", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         End Try
     End Sub
@@ -332,7 +332,7 @@ Partial Public Class frmSystemTools
 
             End If
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString, "TorbeTor", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(ex.Message, "TorbeTor", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         End Try
 
@@ -363,7 +363,7 @@ Partial Public Class frmSystemTools
                 Next
                 MessageBox.Show("All cookies succesfully deleted", "TorbeTor Cookie Killer", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Catch ex As Exception
-                MsgBox(ex.Message.ToString, MsgBoxStyle.Exclamation, "TorbeTor")
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation, "TorbeTor")
             End Try
         End If
 

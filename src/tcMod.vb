@@ -738,12 +738,10 @@ Module tcMod
             RaiseEvent DownloadsChanged()
         End Sub
         Public Function GetDownload(ByVal DownloadID As Integer) As TCDownloader
-            Dim dl As TCDownloader = Me.Downloads.Item(DownloadID)
-            Return dl
+            Return Me.Downloads.Item(DownloadID)
         End Function
         Public Function GetInfo(ByVal DownloadID As Integer) As DownloadInfo
-            Dim di As DownloadInfo = Me.Info.Item(DownloadID)
-            Return di
+            Return Me.Info.Item(DownloadID)
         End Function
 
         Private Sub TCDownloader_DownloadStatus(ByVal sender As Object, ByVal PercentComplete As Integer, ByVal BytesTransferred As Integer, ByVal TotalBytes As Integer) Handles dlDownloader.DownloadStatus
