@@ -15,18 +15,7 @@ Partial Public Class frmMain
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
 
-    ''' <summary>
-    ''' The Windows Forms designer rewrites this region from the form's layout, so hand edits here
-    ''' can be lost. Every field is Friend WithEvents so that handlers elsewhere in the partial
-    ''' class can attach with Handles clauses. Assigning a new instance to one of these fields moves
-    ''' those handlers to the new object.
-    ''' </summary>
     Friend WithEvents lblRSSPosition As System.Windows.Forms.Label
-    ''' <summary>
-    ''' A ToolBarButton has no Click event of its own. Presses reach the owning ToolBar's
-    ''' ButtonClick event, which carries the pressed button in its arguments, so the handler has to
-    ''' compare it against these fields.
-    ''' </summary>
     Friend WithEvents tbbSidebarBlank1 As System.Windows.Forms.ToolBarButton
     Friend WithEvents tbbSidebarBlank2 As System.Windows.Forms.ToolBarButton
     Friend WithEvents tbbSidebarBlank4 As System.Windows.Forms.ToolBarButton
@@ -44,10 +33,6 @@ Partial Public Class frmMain
     Friend WithEvents sbMain As System.Windows.Forms.StatusBar
     Friend WithEvents tcSidebar As System.Windows.Forms.TabControl
     Friend WithEvents pBar As System.Windows.Forms.ProgressBar
-    ''' <summary>
-    ''' This is also an AxHost wrapper around an ActiveX control, with the same single-threaded
-    ''' apartment requirement as WB.
-    ''' </summary>
     Friend WithEvents wmpPlayer As AxWMPLib.AxWindowsMediaPlayer
     Friend WithEvents tbpFavorites As System.Windows.Forms.TabPage
     Friend WithEvents tbbSeparator1 As System.Windows.Forms.ToolBarButton
@@ -56,12 +41,6 @@ Partial Public Class frmMain
     Friend WithEvents lblAddress As System.Windows.Forms.Label
     Friend WithEvents tbbSeparator2 As System.Windows.Forms.ToolBarButton
     Friend WithEvents mnuEditFind As System.Windows.Forms.MenuItem
-    ''' <summary>
-    ''' A System.Windows.Forms.Timer raises Tick on the UI thread, so its handler can use controls
-    ''' without Invoke. A slow Tick handler stalls the whole window, though. The full name keeps
-    ''' this apart from System.Threading.Timer, which the Threading import could otherwise make
-    ''' ambiguous.
-    ''' </summary>
     Friend WithEvents tmrUpdate As System.Windows.Forms.Timer
     Friend WithEvents tbbSeparator3 As System.Windows.Forms.ToolBarButton
     Friend WithEvents pnlMain As System.Windows.Forms.Panel
@@ -134,17 +113,10 @@ Partial Public Class frmMain
     Friend WithEvents btnSystemCleanup As System.Windows.Forms.Button
     Friend WithEvents pbPopupBlocked As System.Windows.Forms.PictureBox
     Friend WithEvents mnuViewSource As System.Windows.Forms.MenuItem
-    ''' <summary>
-    ''' Like tmrUpdate, this ticks on the UI thread, and a Tick only fires while Enabled is True.
-    ''' </summary>
     Friend WithEvents tmrPopupBlocked As System.Windows.Forms.Timer
     Friend WithEvents tcMain As System.Windows.Forms.TabControl
     Friend WithEvents tbpBrowser As System.Windows.Forms.TabPage
     Friend WithEvents mnuViewRefresh As System.Windows.Forms.MenuItem
-    ''' <summary>
-    ''' StatusBarPanels show only while sbMain has ShowPanels set to True. Otherwise the bar
-    ''' displays just its own Text, and these panels stay hidden.
-    ''' </summary>
     Friend WithEvents sbDownloads As System.Windows.Forms.StatusBarPanel
     Friend WithEvents pbDownloads As System.Windows.Forms.PictureBox
     Friend WithEvents mnuViewStop As System.Windows.Forms.MenuItem
@@ -162,10 +134,6 @@ Partial Public Class frmMain
     Friend WithEvents mnuSearchReferenceDictionaryCom As System.Windows.Forms.MenuItem
     Friend WithEvents mnuSearchReferenceThesaurusCom As System.Windows.Forms.MenuItem
     Friend WithEvents mnuViewFoldersFavorites As System.Windows.Forms.MenuItem
-    ''' <summary>
-    ''' AxWebBrowser is an AxHost wrapper around an ActiveX control. AxHost throws unless the
-    ''' creating thread is a single-threaded apartment, so this form must be built on an STA thread.
-    ''' </summary>
     Friend WithEvents WB As AxSHDocVw.AxWebBrowser
     Friend WithEvents mnuViewFolders As System.Windows.Forms.MenuItem
     Friend WithEvents mnuHTMLEditor As System.Windows.Forms.MenuItem
@@ -191,10 +159,6 @@ Partial Public Class frmMain
     Friend WithEvents mnuFileExport As System.Windows.Forms.MenuItem
     Friend WithEvents mnuFileImport As System.Windows.Forms.MenuItem
     Friend WithEvents cmbRss As System.Windows.Forms.ComboBox
-    ''' <summary>
-    ''' A DataColumn can belong to only one DataTable at a time. Adding titles, descriptions or
-    ''' links to a second table throws an ArgumentException.
-    ''' </summary>
     Friend WithEvents items As System.Data.DataTable
     Friend WithEvents mnuFileImportExport As System.Windows.Forms.MenuItem
     Friend WithEvents titles As System.Data.DataColumn
@@ -268,43 +232,14 @@ Partial Public Class frmMain
 #End Region
 
 #Region "Member Variables"
-    ''' <summary>
-    ''' Class-level fields start at their type's default value, so this is False until something
-    ''' sets it. Because it is Public, code outside this form can change it at any time.
-    ''' </summary>
     Public AllowPopups As Boolean
-    ''' <summary>
-    ''' Dim at class level makes this Private. It starts as Nothing rather than an empty string, so
-    ''' a check for either value needs String.IsNullOrEmpty.
-    ''' </summary>
     Dim tmpURL As String
-    ''' <summary>
-    ''' This holds a reference to a node in a tree, not a copy, and it starts as Nothing. Once that
-    ''' node is removed from its tree, its TreeView property returns Nothing.
-    ''' </summary>
     Dim FavoritesCurrentNode As System.Windows.Forms.TreeNode
-    ''' <summary>
-    ''' This stays Guid.Empty until assigned, so a comparison against a real GUID fails before then.
-    ''' </summary>
     Dim cmdGUID As Guid
-    ''' <summary>
-    ''' This starts False and is Public, so code outside the form can read and set it directly.
-    ''' </summary>
     Public mediaPlaying As Boolean
     Public downloadPanel As ucDownloadPanel
-    ''' <summary>
-    ''' This is Private because it is declared with Dim, and it starts False.
-    ''' </summary>
     Dim sidebarStatus As Boolean
-    ''' <summary>
-    ''' This is Nothing until assigned. Since it is Public and not WithEvents, a Handles clause
-    ''' cannot attach to it; handlers need AddHandler.
-    ''' </summary>
     Public browserIE As AxSHDocVw.AxWebBrowser
-    ''' <summary>
-    ''' Like browserIE, this is Nothing until assigned and needs AddHandler for events. Code that
-    ''' can run with either engine has to check which of the two fields is set.
-    ''' </summary>
     Public browserMoz As AxMOZILLACONTROLLib.AxMozillaBrowser
 #End Region
 End Class
